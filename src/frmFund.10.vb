@@ -444,15 +444,6 @@ Partial Public Class frmFund
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Parses with the invariant culture, so "." is the only decimal mark and thousands separators
-    ''' are rejected. A sign and an exponent are accepted. Empty or non-numeric text throws
-    ''' FormatException.
-    ''' </summary>
-    Private Shared Function ToRate(ByVal value As String) As Double
-        Return Double.Parse(value, NumberStyles.Float, CultureInfo.InvariantCulture)
-    End Function
-
 #End Region
 
 #Region "Sezione 3.8"

@@ -448,4 +448,113 @@ Partial Public Class frmFund
             MsgBox(ex.Message)
         End Try
     End Sub
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        ' NEW PRIME BROKER
+        Try
+            If FundCode.Length = 0 Then FundCode = txtCode.Text.Trim
+            Dim fForm As New frmBrokers(True, 0, FundCode)
+            If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                ReloadBrokers()
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub GridPrimeBrokers_CellMouseDown(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GridPrimeBrokers.CellMouseDown
+        Try
+            If e.RowIndex >= 0 Then
+                If e.Button = Windows.Forms.MouseButtons.Left Then
+                    Select Case e.ColumnIndex
+                        Case 4
+                            Dim RecordNumber As Integer = GridPrimeBrokers.Rows(e.RowIndex).Cells("BrID").Value
+                            Dim fForm As New frmBrokers(False, RecordNumber, FundCode)
+                            fForm.txtName.Text = GridPrimeBrokers.Rows(e.RowIndex).Cells("BrName").Value
+                            fForm.txtBIC.Text = GridPrimeBrokers.Rows(e.RowIndex).Cells("BrBIC").Value
+                            fForm.txtLEI.Text = GridPrimeBrokers.Rows(e.RowIndex).Cells("BrLEI").Value
+                            If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                ReloadBrokers()
+                            End If
+                        Case 5
+                            If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+                                Try
+                                    Dim DeleteCommand As New OleDbCommand("DELETE * FROM AIFPrimeBrokers WHERE PrimeBrokersRecordNumber=? AND AIFcode=?;", objConn)
+                                    DeleteCommand.Parameters.AddWithValue("?", CInt(GridPrimeBrokers.Rows(e.RowIndex).Cells("BrID").Value))
+                                    DeleteCommand.Parameters.AddWithValue("?", FundCode)
+                                    DeleteCommand.ExecuteNonQuery()
+                                Catch ex As Exception
+                                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
+                                End Try
+                                ReloadBrokers()
+                            End If
+                    End Select
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub GridMaster_CellMouseDown(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GridMaster.CellMouseDown
+        Try
+            If e.RowIndex >= 0 Then
+                If e.Button = Windows.Forms.MouseButtons.Left Then
+                    Select Case e.ColumnIndex
+                        Case 4
+                            ' frmMaster loads its own row from the record number.
+                            Dim fForm As New frmMaster(False, CInt(GridMaster.Rows(e.RowIndex).Cells("MstId").Value), FundCode)
+                            If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                ReloadMasterFeeder()
+                            End If
+                        Case 5
+                            If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+                                Try
+                                    Dim DeleteCommand As New OleDbCommand("DELETE * FROM AIFMaster WHERE MasterRecordNumber=? AND AIFcode=?;", objConn)
+                                    DeleteCommand.Parameters.AddWithValue("?", CInt(GridMaster.Rows(e.RowIndex).Cells("MstId").Value))
+                                    DeleteCommand.Parameters.AddWithValue("?", FundCode)
+                                    DeleteCommand.ExecuteNonQuery()
+                                Catch ex As Exception
+                                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
+                                End Try
+                                ReloadMasterFeeder()
+                            End If
+                    End Select
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub GridShareClass_CellMouseDown(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GridShareClass.CellMouseDown
+        Try
+            If e.RowIndex >= 0 Then
+                If e.Button = Windows.Forms.MouseButtons.Left Then
+                    Select Case e.ColumnIndex
+                        Case 2
+                            ' frmShareClass loads its own row from the record number.
+                            Dim fForm As New frmShareClass(False, CInt(GridShareClass.Rows(e.RowIndex).Cells("ClID").Value), FundCode)
+                            If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                ReloadClasses()
+                            End If
+                        Case 3
+                            If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+                                Try
+                                    Dim DeleteCommand As New OleDbCommand("DELETE * FROM AIFShareClass WHERE ShareClassRecordNumber=? AND AIFcode=?;", objConn)
+                                    DeleteCommand.Parameters.AddWithValue("?", CInt(GridShareClass.Rows(e.RowIndex).Cells("ClID").Value))
+                                    DeleteCommand.Parameters.AddWithValue("?", FundCode)
+                                    DeleteCommand.ExecuteNonQuery()
+                                Catch ex As Exception
+                                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
+                                End Try
+                                ReloadClasses()
+                            End If
+                    End Select
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 End Class

@@ -177,4 +177,12 @@ Partial Public Class frmFund
         ReportingPeriodType = PeriodType
         TextBox155.Text = AIFMcode '' In new versions of System the AIFM code is the original principal code
     End Sub
+
+    ''' <summary>
+    ''' The main window reloads its funds list only when ShowDialog returns OK, so closing the fund
+    ''' window always returns OK.
+    ''' </summary>
+    Private Sub frmFund_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+    End Sub
 End Class

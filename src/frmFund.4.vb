@@ -71,6 +71,48 @@ Partial Public Class frmFund
   End Sub
 
   ''' <summary>
+  ''' Rebuilds GridInstruments from AIFMainInstrumentsTraded for the current FundCode, ordered by
+  ''' Ranking, in the same clear-then-fill way as ReloadPrincipalExposures.
+  ''' </summary>
+  Private Sub ReloadInstrumentsAIF()
+    Try
+      ' Remove all rows from Grid
+      GridInstruments.Rows.Clear()
+
+      Dim dt As New DataTable
+      Dim Comm As OleDbCommand
+      Comm = New OleDbCommand("SELECT * FROM AIFMainInstrumentsTraded WHERE AIFcode = ? ORDER BY Ranking", objConn)
+      Comm.CommandType = CommandType.Text
+      Comm.Parameters.AddWithValue("?", FundCode)
+      Dim da As OleDbDataAdapter
+      da = New OleDbDataAdapter(Comm)
+      da.MissingSchemaAction = MissingSchemaAction.AddWithKey
+      da.Fill(dt)
+      Comm = Nothing
+      Dim row As DataRow
+      If dt.Rows.Count > 0 Then
+        For Each row In dt.Rows
+          Dim index As Integer
+          index = 0
+          index = Me.GridInstruments.RowCount
+          GridInstruments.Rows.Insert(index)
+          GridInstruments.Rows(index).Cells("InstRanking").Value() = row("Ranking")
+          GridInstruments.Rows(index).Cells("InstType").Value() = row("SubAssetType").ToString.Trim
+          GridInstruments.Rows(index).Cells("InstName").Value() = row("InstrumentName").ToString.Trim
+          If Not IsDBNull(row("PositionValue")) Then
+            GridInstruments.Rows(index).Cells("InstValue").Value() = row("PositionValue")
+          End If
+          GridInstruments.Rows(index).Cells("InstEdit").Value() = "EDIT"
+          GridInstruments.Rows(index).Cells("InstDelete").Value() = "DELETE"
+
+        Next
+      End If
+    Catch ex As Exception
+      MsgBox(ex.Message)
+    End Try
+  End Sub
+
+  ''' <summary>
   ''' Rebuilds GridPortfolio from AIFPortfolioConcentrations for the current FundCode, ordered by
   ''' Ranking. It follows the same clear-then-fill pattern as ReloadPrincipalExposures.
   ''' </summary>

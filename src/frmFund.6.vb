@@ -464,6 +464,8 @@ Partial Public Class frmFund
                 ' The commit happens only after every statement has succeeded.
                 ObjTrans.Commit()
                 MsgBox("Database succesfully updated.", MsgBoxStyle.Information)
+                ' The fund now exists: a further Update saves it instead of inserting it again.
+                If NewPerson Then NewPerson = False
             Catch ex As Exception
                 ' The rollback also removes a new fund's row and its placeholder rows, not just
                 ' the statement that failed.

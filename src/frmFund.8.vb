@@ -395,4 +395,44 @@ Partial Public Class frmFund
         End Try
     End Sub
 
+    Private Sub GridLevSources_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles GridLevSources.CellMouseDown
+        Try
+            If e.RowIndex >= 0 Then
+                If e.Button = Windows.Forms.MouseButtons.Left Then
+                    Select Case e.ColumnIndex
+                        ' Borrowing sources are keyed by their Ranking: edit at column 6 and
+                        ' delete at column 7.
+                        Case 6
+                            Dim Ranking As Integer = GridLevSources.Rows(e.RowIndex).Cells("LevSourcesRanking").Value
+                            Dim frmInd As New frmLevSources(False, Ranking, Me.FundCode)
+                            frmInd.txtName.Text = GridLevSources.Rows(e.RowIndex).Cells("LevSourcesName").Value
+                            frmInd.txtBIC.Text = GridLevSources.Rows(e.RowIndex).Cells("LevSourcesBIC").Value
+                            frmInd.txtLEI.Text = GridLevSources.Rows(e.RowIndex).Cells("LevSourcesLEI").Value
+                            frmInd.TextBox3.Text = GridLevSources.Rows(e.RowIndex).Cells("LevSourcesAmount").Value
+                            If frmInd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                ReloadLevSources()
+                            End If
+                        Case 7
+                            If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+                                Try
+                                    ' The ranking's row stays; it is reset to an unflagged source
+                                    ' with no name, codes or amount.
+                                    Dim Sql As String = "UPDATE AIFBorrowingSource SET [BorrowingSourceFlag]=0,[LeverageAmount]=0,[BorrowingSourceEntityName]='',[EntityIdentificationBIC]='',[EntityIdentificationLEI]='' WHERE Ranking =? AND AIFcode=?;"
+                                    Dim DeleteCommand = New OleDb.OleDbCommand(Sql, objConn)
+                                    DeleteCommand.Parameters.AddWithValue("?", CInt(GridLevSources.Rows(e.RowIndex).Cells("LevSourcesRanking").Value))
+                                    DeleteCommand.Parameters.AddWithValue("?", Me.FundCode)
+                                    DeleteCommand.ExecuteNonQuery()
+                                Catch ex As Exception
+                                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
+                                End Try
+                                ReloadLevSources()
+                            End If
+                    End Select
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 End Class

@@ -1,0 +1,107 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the program's forms as a user would: a fresh database made from AIFMD.sql, clicks on
+''' buttons and grid cells, and a timer that answers each modal dialog while the code waits on it.
+''' Every message box is answered with its first button (OK or Yes) and its text kept in Messages.
+''' </summary>
+Public Module Harness
+
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Steps As New Queue(Of Action(Of Form))
+    Private ReadOnly Seen As New HashSet(Of Form)
+    Private WithEvents Ticker As New Timer With {.Interval = 40}
+
+    ''' <summary>Opens the main window as the program's start does; fresh makes a new database first.</summary>
+    Public Function OpenMain(Optional ByVal fresh As Boolean = True) As frmAIFM
+        CloseDatabase()
+        If fresh Then
+            File.Delete(Path.Combine(Application.StartupPath, "AIFMD.mdb"))
+            For Each f In Directory.GetFiles(Application.StartupPath & "/ExportFiles", "*.xml")
+                File.Delete(f)
+            Next
+        End If
+        Messages.Clear()
+        Steps.Clear()
+        Ticker.Start()
+        Dim main As New frmAIFM
+        main.Show()
+        Return main
+    End Function
+
+    ''' <summary>What to do, in order, with each form other than a message box that opens modally.</summary>
+    Public Sub Answer(ByVal ParamArray actions() As Action(Of Form))
+        For Each a In actions
+            Steps.Enqueue(a)
+        Next
+    End Sub
+
+    ''' <summary>Selects the tab pages that hold the button, so that it can be clicked, and clicks it.</summary>
+    Public Sub Click(ByVal button As Button)
+        Dim c As Control = button
+        While c IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        End While
+        button.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A left mouse button press on a grid cell.</summary>
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
+        Dim args As New DataGridViewCellMouseEventArgs(column, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {args})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the database through the program's own connection, with the OleDb types of the
+    ''' connection's assembly: the stand-in's off Windows, System.Data's on Windows.
+    ''' </summary>
+    Public Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Dim types As Assembly = objConn.GetType().Assembly
+        Dim cmd As Object = Activator.CreateInstance(types.GetType("System.Data.OleDb.OleDbCommand"), sql, objConn)
+        For Each v In values
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        Dim dt As New DataTable
+        Activator.CreateInstance(types.GetType("System.Data.OleDb.OleDbDataAdapter"), cmd).Fill(dt)
+        Return dt
+    End Function
+
+    Public Function Cells(ByVal grid As DataGridView, ByVal column As String) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(column).Value)).ToArray()
+    End Function
+
+    Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
+            Seen.Add(f)
+            Dim dialog As Form = f
+            ' Run outside the tick, so that a dialog that the step opens in turn is answered too.
+            f.BeginInvoke(New Action(Sub() Handle(dialog)))
+        Next
+    End Sub
+
+    Private Sub Handle(ByVal f As Form)
+        Dim t As Type = f.GetType()
+        If t.Name = "MessageBoxForm" Then
+            Messages.Add(CStr(t.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+            Dim buttons = CType(t.GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
+            buttons.First(Function(b) b IsNot Nothing).PerformClick()
+        ElseIf Steps.Count > 0 Then
+            Try
+                Steps.Dequeue()(f)
+            Catch ex As Exception
+                Messages.Add("Step failed: " & ex.ToString())
+                f.Close()
+            End Try
+        Else
+            Messages.Add("Unexpected dialog: " & t.Name)
+            f.Close()
+        End If
+    End Sub
+
+End Module
