@@ -31,6 +31,43 @@ Public Module Harness
         Return main
     End Function
 
+    ''' <summary>Fills the Header tab with a valid AIFM (code AIFM7, reporting code 4) and saves it.</summary>
+    Public Sub SaveHeader(ByVal main As frmAIFM)
+        main.DtPicker1.Value = New Date(2024, 1, 1)
+        main.DtPicker3.Value = New Date(2024, 3, 31)
+        main.ComboBox1.SelectedIndex = 0
+        main.ComboBox2.Text = "2024"
+        main.ComboBox16.SelectedIndex = 0
+        main.ComboBox8.SelectedIndex = 0
+        main.ComboBox6.SelectedIndex = 3
+        main.TextBox1.Text = "CY"
+        main.txtCode.Text = "AIFM7"
+        main.txtName.Text = "Manager Ltd"
+        Click(main.cmdOK2)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the fund window for a new fund as Add New does, fills its Header tab (content type as
+    ''' given, reporting code 2) and saves it with Update. The AIFM header must be saved first.
+    ''' </summary>
+    Public Function NewFund(ByVal main As frmAIFM, ByVal code As String, Optional ByVal contentType As Integer = 2) As frmFund
+        Dim fund As New frmFund(True, "XXX", main.ComboBox1.Text.Substring(0, 2))
+        fund.Show()
+        fund.DtPicker1.Value = New Date(2024, 1, 1)
+        fund.DtPicker3.Value = New Date(2024, 3, 31)
+        fund.DtPicker2.Value = New Date(2020, 5, 1)
+        fund.ComboBox9.SelectedIndex = 0
+        fund.ComboBox5.Text = "2024"
+        fund.ComboBox16.SelectedIndex = 0
+        fund.ComboBox8.SelectedIndex = contentType - 1
+        fund.ComboBox6.SelectedIndex = 1
+        fund.TextBox1.Text = "CY"
+        fund.txtCode.Text = code
+        fund.txtName.Text = "Fund " & code
+        Click(fund.cmdOK)
+        Return fund
+    End Function
+
     ''' <summary>What to do, in order, with each form other than a message box that opens modally.</summary>
     Public Sub Answer(ByVal ParamArray actions() As Action(Of Form))
         For Each a In actions

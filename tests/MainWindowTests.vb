@@ -3,14 +3,15 @@ Public Class MainWindowTests
     <Fact>
     Public Sub AboutOpensAndCloses()
         Dim main = OpenMain()
-        Dim title As String = Nothing
+        Dim version As String = Nothing
         Answer(Sub(f)
-                   title = CType(f, frmAbout).lblTitle.Text
+                   version = CType(f, frmAbout).lblVersion.Text
                    CType(f, frmAbout).cmdOK.PerformClick()
                End Sub)
         main.ToolStripButton2.PerformClick()
         main.Close()
-        Assert.Equal("AIFMD", title)
+        Assert.StartsWith("Version ", version)
+        Assert.Empty(Messages)
     End Sub
 
 End Class
