@@ -117,6 +117,9 @@ Public Module Harness
             If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
             Seen.Add(f)
             Dim dialog As Form = f
+            ' Mono's finalizer of a form that still names its owner lays out the owner, long
+            ' disposed by then, and ends the process: the dialog leaves its owner once closed.
+            AddHandler f.FormClosed, Sub() dialog.Owner = Nothing
             ' Run outside the tick, so that a dialog that the step opens in turn is answered too.
             f.BeginInvoke(New Action(Sub() Handle(dialog)))
         Next
