@@ -506,7 +506,7 @@ Partial Public Class frmAIFM
                         Next
                     Else
                         MsgBox("No data found in database.", MsgBoxStyle.Critical)
-                        Exit Sub
+                        Throw New ApplicationException("ValidationErrorUser")
                     End If
 
 
@@ -554,7 +554,7 @@ Partial Public Class frmAIFM
                         Catch ex12 As Exception
                         End Try
                         Try
-                            My.Computer.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                            FileIO.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                         Catch ex21 As Exception
 
                         End Try
@@ -580,7 +580,7 @@ Partial Public Class frmAIFM
                 Catch ex12 As Exception
                 End Try
                 Try
-                    My.Computer.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    FileIO.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                 Catch ex21 As Exception
 
                 End Try

@@ -95,7 +95,7 @@ Partial Public Class frmAIFM
                     Catch ex As Exception
                     End Try
                     Try
-                        My.Computer.FileSystem.DeleteFile(ApplicationDirectory + "\ExportFiles\" + ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        FileIO.FileSystem.DeleteFile(ApplicationDirectory + "\ExportFiles\" + ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                     Catch ex As Exception
                     End Try
                     ExportFileNumber = ExportFileNumber - 1
@@ -113,7 +113,7 @@ Partial Public Class frmAIFM
                 Catch exx As Exception
                 End Try
                 Try
-                    My.Computer.FileSystem.DeleteFile(ApplicationDirectory + "\ExportFiles\" + ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    FileIO.FileSystem.DeleteFile(ApplicationDirectory + "\ExportFiles\" + ExportFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                 Catch exx As Exception
                 End Try
                 ExportFileNumber = ExportFileNumber - 1

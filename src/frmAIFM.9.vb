@@ -1958,7 +1958,7 @@ Partial Public Class frmAIFM
                         ' DeletePermanently bypasses the Recycle Bin, and OnlyErrorDialogs lets
                         ' Windows show a dialog if the delete fails. Any exception is ignored so
                         ' that the counter is still restored.
-                        My.Computer.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                     Catch ex As Exception
                     End Try
                     ' Puts the counter back so the number is reused.
@@ -2000,7 +2000,7 @@ Partial Public Class frmAIFM
                     Catch ex As Exception
                     End Try
                     Try
-                        My.Computer.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                        Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                     Catch ex As Exception
                     End Try
                     ' Restores the counter so a rejected file does not use up a number.
@@ -2021,7 +2021,7 @@ Partial Public Class frmAIFM
                 Catch ex1 As Exception
                 End Try
                 Try
-                    My.Computer.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(ApplicationDirectory & "\ExportFiles\" & ExportFilename, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                 Catch ex1 As Exception
                 End Try
                 ExportFileNumber = ExportFileNumber - 1
