@@ -164,7 +164,7 @@ Partial Public Class frmAIFM
                             Catch ex As Exception
                                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                             End Try
-                            ReloadAssumptions()
+                            BeginInvoke(New MethodInvoker(AddressOf ReloadAssumptions))
                         End If
                 End Select
             End If

@@ -552,7 +552,7 @@ Partial Public Class frmFund
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
 
-                                ReloadRiskGroups()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadRiskGroups))
                             End If
                         Case Else
 

@@ -313,7 +313,7 @@ Partial Public Class frmFund
 
                         ' Reloads even when the delete failed, so the grid shows what the table
                         ' actually holds.
-                        ReloadAssumptions()
+                        BeginInvoke(New MethodInvoker(AddressOf ReloadAssumptions))
                     Else
                         Exit Sub
                     End If
@@ -486,7 +486,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadBrokers()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadBrokers))
                             End If
                     End Select
                 End If
@@ -517,7 +517,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadMasterFeeder()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadMasterFeeder))
                             End If
                     End Select
                 End If
@@ -548,7 +548,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadClasses()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadClasses))
                             End If
                     End Select
                 End If

@@ -53,7 +53,7 @@ Partial Public Class frmFund
                                 End Try
                                 ' This reload sits outside the inner Try, so it runs even when the
                                 ' delete failed and the grid shows what the database now holds.
-                                ReloadIndAssetTypeExposures()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadIndAssetTypeExposures))
                             End If
                     End Select
                 End If
@@ -91,7 +91,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadIndAssetTypeTurnovers()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadIndAssetTypeTurnovers))
                             End If
                     End Select
                 End If
@@ -127,7 +127,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadIndCurrencyExposures()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadIndCurrencyExposures))
                             End If
                     End Select
                 End If
@@ -167,7 +167,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadIndInfluence()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadIndInfluence))
                             End If
                     End Select
                 End If
@@ -252,7 +252,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadRiskMarket()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadRiskMarket))
                             End If
                     End Select
                 End If
@@ -385,7 +385,7 @@ Partial Public Class frmFund
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Error deleting record in database.")
                                 End Try
-                                ReloadLevStructures()
+                                BeginInvoke(New MethodInvoker(AddressOf ReloadLevStructures))
                             End If
                     End Select
                 End If

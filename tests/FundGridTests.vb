@@ -60,6 +60,7 @@ Public Class FundGridTests
         Assert.Contains("The Question Number already exists.", Messages)
         Assert.Equal({"1|First changed"}, Rows("SELECT QuestionNumber, AssumptionDescription FROM AIFAssumptions"))
         Assert.Equal({"First changed"}, Cells(fund.GridAssumptions, "AssDescription"))
+        Assert.True(fund.Visible)
         Finish(main, fund)
     End Sub
 

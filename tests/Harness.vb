@@ -86,10 +86,24 @@ Public Module Harness
         Application.DoEvents()
     End Sub
 
-    ''' <summary>A left mouse button press on a grid cell.</summary>
+    ''' <summary>
+    ''' A left mouse button press on a grid cell as the grid receives a user's click: its tab pages
+    ''' are selected, the cell is scrolled into view, and the grid's OnMouseDown gets the cell's place.
+    ''' </summary>
     Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
-        Dim args As New DataGridViewCellMouseEventArgs(column, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {args})
+        Dim c As Control = grid
+        While c IsNot Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+            c = c.Parent
+        End While
+        Application.DoEvents()
+        If grid.GetCellDisplayRectangle(column, row, True).Width < grid.Columns(column).Width Then
+            grid.FirstDisplayedScrollingColumnIndex = column
+        End If
+        If Not grid.Rows(row).Displayed Then grid.FirstDisplayedScrollingRowIndex = row
+        Dim place As Rectangle = grid.GetCellDisplayRectangle(column, row, True)
+        Dim args As New MouseEventArgs(MouseButtons.Left, 1, place.X + place.Width \ 2, place.Y + place.Height \ 2, 0)
+        GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {args})
         Application.DoEvents()
     End Sub
 

@@ -206,6 +206,7 @@ Public Class MainWindowTests
         ClickCell(main.GridFunds, 3, 0)
         Assert.Equal("Gamma Fund", shown)
         ClickCell(main.GridFunds, 4, 0)
+        Assert.True(main.Visible)
         Assert.Empty(Cells(main.GridFunds, "FndCode"))
         Assert.Equal(0, Query("SELECT * FROM AIFs").Rows.Count)
         main.Close()
