@@ -75,13 +75,18 @@ Public Module Harness
         Next
     End Sub
 
-    ''' <summary>Selects the tab pages that hold the button, so that it can be clicked, and clicks it.</summary>
-    Public Sub Click(ByVal button As Button)
-        Dim c As Control = button
+    ''' <summary>Selects the tab pages that hold the control, so that it is shown.</summary>
+    Private Sub SelectTabs(ByVal control As Control)
+        Dim c As Control = control
         While c IsNot Nothing
             If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
             c = c.Parent
         End While
+    End Sub
+
+    ''' <summary>Selects the tab pages that hold the button, so that it can be clicked, and clicks it.</summary>
+    Public Sub Click(ByVal button As Button)
+        SelectTabs(button)
         button.PerformClick()
         Application.DoEvents()
     End Sub
@@ -91,11 +96,7 @@ Public Module Harness
     ''' are selected, the cell is scrolled into view, and the grid's OnMouseDown gets the cell's place.
     ''' </summary>
     Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
-        Dim c As Control = grid
-        While c IsNot Nothing
-            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
-            c = c.Parent
-        End While
+        SelectTabs(grid)
         Application.DoEvents()
         If grid.GetCellDisplayRectangle(column, row, True).Width < grid.Columns(column).Width Then
             grid.FirstDisplayedScrollingColumnIndex = column
