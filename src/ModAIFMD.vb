@@ -347,10 +347,10 @@ Module ModAIFMD
                 Return False
             End If
         Catch ex As Exception
-            ' Any exception, including Nothing as input, shows the message and then returns True,
-            ' so the caller treats the code as valid.
+            ' Any exception, including Nothing as input, shows the message and then returns False,
+            ' so the caller treats the code as invalid.
             MsgBox("Error validating AIFM national Code: " & ex.Message)
-            Return True
+            Return False
         End Try
     End Function
 
@@ -691,9 +691,9 @@ Module ModAIFMD
             End If
         Catch ex As Exception
             ' As in ValidateFundManager, any exception shows a message and counts the code as
-            ' valid.
+            ' invalid.
             MsgBox("Error validating AIFM national Code: " & ex.Message)
-            Return True
+            Return False
         End Try
     End Function
 
