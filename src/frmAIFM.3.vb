@@ -324,12 +324,13 @@ Partial Public Class frmAIFM
                 objCmd.CommandText = sSQL
                 objCmd.ExecuteNonQuery()
 
-                ' A count of 0 means AIFM has no row to update. The success message below is still
-                ' shown afterwards.
+                ' A count of 0 means AIFM has no row to update. The success message is then not
+                ' shown.
                 If objCmd.ExecuteNonQuery = 0 Then
                     MsgBox("Error updating Manager Details. No row in database.", MsgBoxStyle.Critical)
+                Else
+                    MsgBox("AIFMD details succesfully updated in database.", MsgBoxStyle.Information)
                 End If
-                MsgBox("AIFMD details succesfully updated in database.", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Error updating AIFMD details in database.")
             End Try
@@ -347,11 +348,11 @@ Partial Public Class frmAIFM
             Dim dtReportEnd As DateTime = DtPicker3.Value
 
             ' A picker value of 1 January 1900 is treated as no date chosen.
-            If Format(dtReportStart, "MM/dd/yyyy") = "01/01/1900" Then
+            If Format(dtReportStart, "MM\/dd\/yyyy") = "01/01/1900" Then
                 MsgBox("You have to specify the Report Start Date.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
-            If Format(dtReportEnd, "MM/dd/yyyy") = "01/01/1900" Then
+            If Format(dtReportEnd, "MM\/dd\/yyyy") = "01/01/1900" Then
                 MsgBox("You have to specify the Report End Date.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
@@ -491,8 +492,8 @@ Partial Public Class frmAIFM
                 ' the text, and the seven ? marks are filled in the order of the AddWithValue
                 ' calls below. There is no WHERE clause, so every AIFM row is updated.
                 Dim sSQL As String = "UPDATE AIFM SET [AIFMcode]=?,[AIFMName]=?" & _
-                                    ",[ReportingPeriodStartDate]=#" & Format(dtReportStart, "MM/dd/yyyy") & "#" & _
-                                    ",[ReportingPeriodEndDate]=#" & Format(dtReportEnd, "MM/dd/yyyy") & "#" & _
+                                    ",[ReportingPeriodStartDate]=#" & Format(dtReportStart, "MM\/dd\/yyyy") & "#" & _
+                                    ",[ReportingPeriodEndDate]=#" & Format(dtReportEnd, "MM\/dd\/yyyy") & "#" & _
                                     ",[ReportingPeriodYear]=" & strRepPerYear & "" & _
                                     ",[ReportingPeriodType]=?" & _
                                     ",[AIFMReportingObligationChangeFrequencyCode]=?" & _
