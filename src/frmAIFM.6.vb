@@ -46,7 +46,7 @@ Partial Public Class frmAIFM
                             FirmFileValidationResult = 6
                             FirmValidErrorMessage = "The XML schema name can not be located."
                             Exit While
-                        ElseIf FirmValidErrorMessage.IndexOf("Could not find file") > 0 Then
+                        ElseIf FirmValidErrorMessage.IndexOf("Could not find file") >= 0 Then
                             FirmFileValidationResult = 7
                             FirmValidErrorMessage = "The XML schema name is incorrect."
                             Exit While
