@@ -11,8 +11,8 @@ Partial Public Class frmAIFM
     Private Sub CreateXMLfileAIFcancel()
 
         Try
-            If Not My.Computer.FileSystem.DirectoryExists("ExportFiles") Then
-                MkDir("ExportFiles")
+            If Not My.Computer.FileSystem.DirectoryExists(ApplicationDirectory + "\ExportFiles") Then
+                MkDir(ApplicationDirectory + "\ExportFiles")
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -121,6 +121,7 @@ Partial Public Class frmAIFM
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            ExportFileNumber = ExportFileNumber - 1
         End Try
 
     End Sub
