@@ -11,8 +11,8 @@ Partial Public Class frmAIFM
     Private Sub CreateXMLfileAIF()
 
         Try
-            If Not My.Computer.FileSystem.DirectoryExists("ExportFiles") Then
-                MkDir("ExportFiles")
+            If Not My.Computer.FileSystem.DirectoryExists(ApplicationDirectory & "\ExportFiles") Then
+                MkDir(ApplicationDirectory & "\ExportFiles")
             End If
         Catch ex As Exception
             ' A folder that cannot be created is only reported and the export goes on. Opening the
@@ -40,9 +40,8 @@ Partial Public Class frmAIFM
             ' above 999999 simply produce more digits.
             ExportFilename = strCode & "_DATAIF_CY_" & Format(ExportFileNumber, "000000") & "_" & Format(Now, "yy") & ".xml"
             ' FileMode.Create replaces any existing file with the same name. An exception here or
-            ' in the writer constructor reaches the outermost Catch, which only reports it. The
-            ' inner handler that deletes the file and restores the counter does not cover these
-            ' two lines.
+            ' in the writer constructor reaches the outermost Catch, which reports it and restores
+            ' the counter. The inner handler that deletes the file does not cover these two lines.
             Dim fs As New System.IO.FileStream(ApplicationDirectory & "\ExportFiles\" & ExportFilename, IO.FileMode.Create)
             Dim w As New System.Xml.XmlTextWriter(fs, System.Text.Encoding.UTF8)
 
@@ -316,7 +315,8 @@ Partial Public Class frmAIFM
                                 (Not IsDBNull(DataRow("AIFIdentifierTicker")) AndAlso DataRow("AIFIdentifierTicker").ToString.Trim.Length > 0) OrElse _
                                 (Not IsDBNull(DataRow("AIFIdentifierRIC")) AndAlso DataRow("AIFIdentifierRIC").ToString.Trim.Length > 0) OrElse _
                                 (Not IsDBNull(DataRow("AIFIdentifierECB")) AndAlso DataRow("AIFIdentifierECB").ToString.Trim.Length > 0) OrElse _
-                                (Not IsDBNull(DataRow("OldAIFIdentifierNCACode")) AndAlso DataRow("OldAIFIdentifierNCACode").ToString.Trim.Length > 0) Then
+                                (Not IsDBNull(DataRow("OldAIFIdentifierNCACode")) AndAlso DataRow("OldAIFIdentifierNCACode").ToString.Trim.Length > 0) OrElse _
+                                (Not IsDBNull(DataRow("OldAIFIdentifierNCACountryCode")) AndAlso DataRow("OldAIFIdentifierNCACountryCode").ToString.Trim.Length > 0) Then
 
                                 ' AIF Identification
                                 w.WriteStartElement("AIFIdentification")
@@ -2028,8 +2028,9 @@ Partial Public Class frmAIFM
             End Try
         Catch ex As Exception
             ' Only failures before the inner Try reach here, such as opening the file or creating
-            ' the writer. This handler only reports them.
+            ' the writer. This handler reports them and restores the counter.
             MsgBox(ex.ToString)
+            ExportFileNumber = ExportFileNumber - 1
         End Try
 
     End Sub
