@@ -138,15 +138,16 @@ Partial Public Class frmFund
                     ' Finally restores the previous culture even when a check below exits the sub.
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
 
-                    ' The sum must equal 100 exactly, with no tolerance, unlike the financing
+                    ' The sum, rounded to 6 decimals to drop binary rounding noise, must equal 100,
+                    ' with no further tolerance, unlike the financing
                     ' profile, which accepts 99 to 101. A non-numeric rate makes CDbl throw and
                     ' lands in the Catch below.
-                    If CDbl(PortfolioLiquidityInDays0to1Rate) + CDbl(PortfolioLiquidityInDays2to7Rate) + CDbl(PortfolioLiquidityInDays8to30Rate) + CDbl(PortfolioLiquidityInDays31to90Rate) + CDbl(PortfolioLiquidityInDays91to180Rate) + CDbl(PortfolioLiquidityInDays181to365Rate) + CDbl(PortfolioLiquidityInDays365MoreRate) <> 100 Then
+                    If Math.Round(CDbl(PortfolioLiquidityInDays0to1Rate) + CDbl(PortfolioLiquidityInDays2to7Rate) + CDbl(PortfolioLiquidityInDays8to30Rate) + CDbl(PortfolioLiquidityInDays31to90Rate) + CDbl(PortfolioLiquidityInDays91to180Rate) + CDbl(PortfolioLiquidityInDays181to365Rate) + CDbl(PortfolioLiquidityInDays365MoreRate), 6) <> 100 Then
                         MsgBox("The sum of Portfolio Liquidity should be 100%.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
 
-                    If CDbl(InvestorLiquidityInDays0to1Rate) + CDbl(InvestorLiquidityInDays2to7Rate) + CDbl(InvestorLiquidityInDays8to30Rate) + CDbl(InvestorLiquidityInDays31to90Rate) + CDbl(InvestorLiquidityInDays91to180Rate) + CDbl(InvestorLiquidityInDays181to365Rate) + CDbl(InvestorLiquidityInDays365MoreRate) <> 100 Then
+                    If Math.Round(CDbl(InvestorLiquidityInDays0to1Rate) + CDbl(InvestorLiquidityInDays2to7Rate) + CDbl(InvestorLiquidityInDays8to30Rate) + CDbl(InvestorLiquidityInDays31to90Rate) + CDbl(InvestorLiquidityInDays91to180Rate) + CDbl(InvestorLiquidityInDays181to365Rate) + CDbl(InvestorLiquidityInDays365MoreRate), 6) <> 100 Then
                         MsgBox("The sum of Investor Liquidity should be 100%.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
@@ -474,6 +475,7 @@ Partial Public Class frmFund
                                 'reload grid page
                                 ReloadRiskCCP()
                             End If
+                            frmNewRiskCCP.Dispose()
 
                         Case 7
 
@@ -534,6 +536,7 @@ Partial Public Class frmFund
                                 'reload grid page
                                 ReloadRiskGroups()
                             End If
+                            frmNewRiskInv.Dispose()
 
                         Case 4
 
@@ -579,6 +582,7 @@ Partial Public Class frmFund
                 'reload grid page
                 ReloadRiskGroups()
             End If
+            frmNewRiskGroups.Dispose()
 
 
         Catch ex As Exception
