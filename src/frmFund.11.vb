@@ -409,7 +409,8 @@ Partial Public Class frmFund
             objCMD.Parameters.AddWithValue("?", ECB)
             objCMD.Parameters.AddWithValue("?", OldNCA)
             objCMD.Parameters.AddWithValue("?", OldCtry)
-            ' FundCode is not re-read from txtCode here; it holds the value it was last assigned.
+            ' FundCode is re-read from txtCode here, as in the monthly save.
+            FundCode = txtCode.Text.Trim
             objCMD.Parameters.AddWithValue("?", FundCode)
             objCMD.ExecuteNonQuery()
 
