@@ -109,7 +109,7 @@ Partial Public Class frmFund
                     ' user sees.
                     GridLevSources.Rows(rowCounter).Cells("LevSourcesRanking").Value = LevSourcesRow("Ranking")
                     ' Only a stored value of 1 shows as TRUE. Every other value shows FALSE.
-                    If LevSourcesRow("BorrowingSourceFlag") = 1 Then
+                    If Not IsDBNull(LevSourcesRow("BorrowingSourceFlag")) AndAlso LevSourcesRow("BorrowingSourceFlag") = 1 Then
                         GridLevSources.Rows(rowCounter).Cells("LevSourcesFlag").Value = "TRUE"
                     Else
                         GridLevSources.Rows(rowCounter).Cells("LevSourcesFlag").Value = "FALSE"
