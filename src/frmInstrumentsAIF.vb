@@ -147,7 +147,7 @@ Public Class frmInstrumentsAIF
 
                     ' 1 January 1900 is the picker's initial value. It stands for "no date
                     ' entered", and the NTA update writes the same date back.
-                    If Format(AIIExpiryDate, "MM/dd/yyyy") = "01/01/1900" Then
+                    If Format(AIIExpiryDate, "MM\/dd\/yyyy") = "01/01/1900" Then
                         MsgBox("You have to specify the Expiry Date.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
@@ -262,7 +262,7 @@ Public Class frmInstrumentsAIF
                     If Not NewPerson Then
 
                         SQLQuery = "UPDATE AIFMainInstrumentsTraded SET " &
-                               "[SubAssetType]=?,[InstrumentName]=?,[InstrumentCodeType]=?,[PositionType]=?,[PositionValue]=" & PositionValue & ",[ShortPositionHedgingRate]=" & ShortPositionHedgingRate & ",[ISINInstrumentIdentification]=?,[AIIExchangeCode]=?,[AIIProductCode]=?,[AIIDerivativeType]=?,[AIIPutCallIdentifier]=?,[AIIExpiryDate]=#" & Format(AIIExpiryDate, "MM/dd/yyyy") & "#,[AIIStrikePrice]=" & AIIStrikePrice & " " &
+                               "[SubAssetType]=?,[InstrumentName]=?,[InstrumentCodeType]=?,[PositionType]=?,[PositionValue]=" & PositionValue & ",[ShortPositionHedgingRate]=" & ShortPositionHedgingRate & ",[ISINInstrumentIdentification]=?,[AIIExchangeCode]=?,[AIIProductCode]=?,[AIIDerivativeType]=?,[AIIPutCallIdentifier]=?,[AIIExpiryDate]=#" & Format(AIIExpiryDate, "MM\/dd\/yyyy") & "#,[AIIStrikePrice]=" & AIIStrikePrice & " " &
                                "WHERE Ranking =" & ShareClassID & " AND AIFcode=?" & ";"
                         ' FundCode comes last because AIFcode=? is the final placeholder, in the
                         ' WHERE clause. Ranking, value, rate, date and strike price are written
@@ -270,7 +270,7 @@ Public Class frmInstrumentsAIF
                         QueryParams = New String() {SubAssetType, InstrumentName, InstrumentCodeType, PositionType, ISINCode, AIIExchangeCode, AIIProductCode, AIIDerivativeType, AIIPutCallIdentifier, FundCode}
                     Else
                         SQLQuery = "INSERT INTO AIFMainInstrumentsTraded (AIFcode,SubAssetType,Ranking,InstrumentName,InstrumentCodeType,PositionType,PositionValue,ShortPositionHedgingRate,ISINInstrumentIdentification,AIIExchangeCode,AIIProductCode,AIIDerivativeType,AIIPutCallIdentifier,AIIExpiryDate,AIIStrikePrice) " &
-                           "values (?,?," & NRanking & ",?,?,?," & PositionValue & "," & ShortPositionHedgingRate & ",?,?,?,?,?,#" & Format(AIIExpiryDate, "MM/dd/yyyy") & "#," & AIIStrikePrice & ")"
+                           "values (?,?," & NRanking & ",?,?,?," & PositionValue & "," & ShortPositionHedgingRate & ",?,?,?,?,?,#" & Format(AIIExpiryDate, "MM\/dd\/yyyy") & "#," & AIIStrikePrice & ")"
                         ' FundCode comes first here because AIFcode is the first column. Ranking,
                         ' value, rate, date and strike price are written into the text, so they
                         ' are not in this array.
