@@ -22,12 +22,12 @@ Partial Public Class frmFund
             DTP2 = DtPicker2.Value
 
             ' A date of 1 January 1900 is treated as not set.
-            If Format(DTP3, "MM/dd/yyyy") = "01/01/1900" Then
+            If Format(DTP3, "MM\/dd\/yyyy") = "01/01/1900" Then
                 MsgBox("You have to specify the Report Start Date.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
 
-            If Format(DTP1, "MM/dd/yyyy") = "01/01/1900" Then
+            If Format(DTP1, "MM\/dd\/yyyy") = "01/01/1900" Then
                 MsgBox("You have to specify the Report End Date.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
@@ -98,7 +98,7 @@ Partial Public Class frmFund
                 Exit Sub
             End If
 
-            If Format(DTP2, "MM/dd/yyyy") = "01/01/1900" Then
+            If Format(DTP2, "MM\/dd\/yyyy") = "01/01/1900" Then
                 MsgBox("You have to specify the Inception Date.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
@@ -239,7 +239,7 @@ Partial Public Class frmFund
                     ' literal. The integer fields come from parsed numbers and are placed in the
                     ' text directly.
                     AIFS = "UPDATE AIFs SET [AIFName]=?" & _
-                                              ",[AIFInceptionDate]=#" & Format(DTP2, "MM/dd/yyyy") & _
+                                              ",[AIFInceptionDate]=#" & Format(DTP2, "MM\/dd\/yyyy") & _
                                               "#,[AIFContentType]=" & ContentType & _
                                               ",[AIFReportingCode]=" & ReportingCode & _
                                               ",[AIFDomicile]=?" & _
@@ -256,7 +256,7 @@ Partial Public Class frmFund
                 Else
                     ' The placeholder order here is code, name, domicile, which matches the
                     ' parameters added below.
-                    AIFS = "INSERT INTO AIFs (AIFcode,AIFName,AIFInceptionDate,AIFContentType,AIFReportingCode,AIFDomicile,AIFLastReportingFlag,AIFEEAFlag) values (?,?,#" & Format(DTP2, "MM/dd/yyyy") & _
+                    AIFS = "INSERT INTO AIFs (AIFcode,AIFName,AIFInceptionDate,AIFContentType,AIFReportingCode,AIFDomicile,AIFLastReportingFlag,AIFEEAFlag) values (?,?,#" & Format(DTP2, "MM\/dd\/yyyy") & _
                            "#," & ContentType & "," & ReportingCode & ",?," & LastReportingFlag & "," & EEA & ")"
                     Dim oledbCmd As New OleDb.OleDbCommand(AIFS, objConn, ObjTrans)
                     oledbCmd.Parameters.AddWithValue("@AIFcode", FundCode)
@@ -440,8 +440,8 @@ Partial Public Class frmFund
 
                 ' This runs for new and existing funds alike. It must come after the insert,
                 ' because for a new fund the WHERE clause only matches the row created above.
-                Dim FundPeriodSqlStr As String = "UPDATE AIFs SET [ReportingPeriodStartDate]=#" & Format(DTP3, "MM/dd/yyyy") & _
-                                                "#,[ReportingPeriodEndDate]=#" & Format(DTP1, "MM/dd/yyyy") & _
+                Dim FundPeriodSqlStr As String = "UPDATE AIFs SET [ReportingPeriodStartDate]=#" & Format(DTP3, "MM\/dd\/yyyy") & _
+                                                "#,[ReportingPeriodEndDate]=#" & Format(DTP1, "MM\/dd\/yyyy") & _
                                                 "#,[ReportingPeriodYear]=" & txtRY & _
                                                 ",[ReportingPeriodType]=?" & _
                                                 ",[AIFReportingObligationChangeFrequencyCode]=?" & _
