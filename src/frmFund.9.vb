@@ -505,10 +505,10 @@ Partial Public Class frmFund
                     End If
                 End If
 
-                ' The repo group has three parts, and all three count toward the 100. For example,
-                ' 50 + 30 + 20 passes.
+                ' The repo group has three parts, and all three count toward the 100; their sum is
+                ' rounded to 6 decimals first. For example, 50 + 30 + 20 passes.
                 If (rate8 <> -1) Or (rate9 <> -1) Or (rate10 <> -1) Then
-                    If (CDbl(rate8) + CDbl(rate9) + CDbl(rate10)) <> 100 Then
+                    If Math.Round(CDbl(rate8) + CDbl(rate9) + CDbl(rate10), 6) <> 100 Then
                         MsgBox("The sum of Cleared Repos should be 100%.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
