@@ -26,6 +26,7 @@ Partial Public Class frmAIFM
                         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                             ReloadMarkets()
                         End If
+                        frm.Dispose()
                     Case 5  ' Delete
                         If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                             Try
@@ -85,6 +86,7 @@ Partial Public Class frmAIFM
                         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                             ReloadInstruments()
                         End If
+                        frm.Dispose()
                     Case 4  ' Delete
                         If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                             Try
@@ -129,6 +131,7 @@ Partial Public Class frmAIFM
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ReloadAssumptions()
             End If
+            frm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -148,6 +151,7 @@ Partial Public Class frmAIFM
                         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                             ReloadAssumptions()
                         End If
+                        frm.Dispose()
                     Case 3  ' Delete
                         If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                             Try

@@ -235,6 +235,7 @@ Partial Public Class frmFund
                 'Reload Assumptions
                 ReloadAssumptions()
             End If
+            fForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -293,6 +294,7 @@ Partial Public Class frmFund
                     If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                         ReloadAssumptions()
                     End If
+                    fForm.Dispose()
                 Case 3
                     'Delete
                     If MsgBox("Are you sure you want to delete the selected record?", vbQuestion + vbOKCancel) = MsgBoxResult.Ok Then
@@ -431,6 +433,7 @@ Partial Public Class frmFund
             If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ReloadClasses()
             End If
+            fForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -445,6 +448,7 @@ Partial Public Class frmFund
             If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ReloadMasterFeeder()
             End If
+            fForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -458,6 +462,7 @@ Partial Public Class frmFund
             If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ReloadBrokers()
             End If
+            fForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -477,6 +482,7 @@ Partial Public Class frmFund
                             If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadBrokers()
                             End If
+                            fForm.Dispose()
                         Case 5
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -508,6 +514,7 @@ Partial Public Class frmFund
                             If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadMasterFeeder()
                             End If
+                            fForm.Dispose()
                         Case 5
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -539,6 +546,7 @@ Partial Public Class frmFund
                             If fForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadClasses()
                             End If
+                            fForm.Dispose()
                         Case 3
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try

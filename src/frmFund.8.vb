@@ -35,6 +35,7 @@ Partial Public Class frmFund
                             If frmInd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadIndAssetTypeExposures()
                             End If
+                            frmInd.Dispose()
                         Case 6
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -80,6 +81,7 @@ Partial Public Class frmFund
                             If frmInd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadIndAssetTypeTurnovers()
                             End If
+                            frmInd.Dispose()
                         Case 5
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -116,6 +118,7 @@ Partial Public Class frmFund
                             If frmInd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadIndCurrencyExposures()
                             End If
+                            frmInd.Dispose()
                         Case 5
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -156,6 +159,7 @@ Partial Public Class frmFund
                             If frmInd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadIndInfluence()
                             End If
+                            frmInd.Dispose()
                         Case 8
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -190,6 +194,7 @@ Partial Public Class frmFund
             If DlgFrDr.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ReloadRiskMarket()
             End If
+            DlgFrDr.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -205,6 +210,7 @@ Partial Public Class frmFund
             If DlgFrDr.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ReloadLevStructures()
             End If
+            DlgFrDr.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -236,6 +242,7 @@ Partial Public Class frmFund
                             If frmDrIn.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadRiskMarket()
                             End If
+                            frmDrIn.Dispose()
                         Case 13
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -283,6 +290,7 @@ Partial Public Class frmFund
                             If frmDrIn.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadRiskFCE()
                             End If
+                            frmDrIn.Dispose()
                         Case 7
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -330,6 +338,7 @@ Partial Public Class frmFund
                             If frmDrIn.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadRiskCFE()
                             End If
+                            frmDrIn.Dispose()
                         Case 7
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -372,6 +381,7 @@ Partial Public Class frmFund
                             If frmInd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadLevStructures()
                             End If
+                            frmInd.Dispose()
                         Case 6
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
@@ -412,6 +422,7 @@ Partial Public Class frmFund
                             If frmInd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                                 ReloadLevSources()
                             End If
+                            frmInd.Dispose()
                         Case 7
                             If MsgBox("Are you sure you want to delete the selected record?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                                 Try
