@@ -17,8 +17,8 @@ Partial Public Class frmAIFM
         Try
             ' A failure to create the folder is only reported. The export still goes ahead, and
             ' the file write below fails if the folder is missing.
-            If My.Computer.FileSystem.DirectoryExists("ExportFiles") = False Then
-                MkDir("ExportFiles")
+            If My.Computer.FileSystem.DirectoryExists(ApplicationDirectory & "\ExportFiles") = False Then
+                MkDir(ApplicationDirectory & "\ExportFiles")
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -593,8 +593,9 @@ Partial Public Class frmAIFM
 
         Catch ex As Exception
             ' Errors raised before the inner Try, such as failing to open the file, show the full
-            ' exception text.
+            ' exception text and give the file number back.
             MsgBox(ex.ToString)
+            ExportFileNumber = ExportFileNumber - 1
         End Try
 
     End Sub
