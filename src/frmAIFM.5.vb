@@ -243,11 +243,12 @@ Partial Public Class frmAIFM
                             '<AIFMIdentifier>
                             If dr.Item("AIFMIdentifierBIC").ToString.Trim.Length > 0 _
                                 Or dr.Item("AIFMIdentifierLEI").ToString.Trim.Length > 0 _
-                                Or dr.Item("OldAIFMIdentifierNCACode").ToString.Trim.Length > 0 Then
+                                Or dr.Item("OldAIFMIdentifierNCACode").ToString.Trim.Length > 0 _
+                                Or dr.Item("OldAIFMIdentifierNCACountryCode").ToString.Trim.Length > 0 Then
 
-                                ' The identifier block is written if the BIC, LEI or old national
-                                ' code is filled. Inside it, LEI comes before BIC, and the
-                                ' former-authority block comes last.
+                                ' The identifier block is written if the BIC, LEI, old national
+                                ' code or old country code is filled. Inside it, LEI comes before
+                                ' BIC, and the former-authority block comes last.
                                 .WriteStartElement("AIFMIdentifier")
                                 If Not IsDBNull(dr.Item("AIFMIdentifierLEI")) Then
                                     If dr.Item("AIFMIdentifierLEI").ToString.Trim.Length > 0 Then
