@@ -402,7 +402,7 @@ Partial Public Class frmFund
           GridRiskFCE.Rows.Insert(index)
           GridRiskFCE.Rows(index).Cells("RiskFCERanking").Value() = row("Ranking")
           ' Only a flag equal to 1 shows TRUE. Every other value, such as 0 or 2, shows FALSE.
-          If row("CounterpartyExposureFlag") = 1 Then
+          If Not IsDBNull(row("CounterpartyExposureFlag")) AndAlso row("CounterpartyExposureFlag") = 1 Then
             GridRiskFCE.Rows(index).Cells("RiskFCEFlag").Value() = "TRUE"
           Else
             GridRiskFCE.Rows(index).Cells("RiskFCEFlag").Value() = "FALSE"
@@ -454,7 +454,7 @@ Partial Public Class frmFund
           GridRiskCFE.Rows.Insert(index)
           GridRiskCFE.Rows(index).Cells("RiskCFERanking").Value() = row("Ranking")
           ' Only a flag equal to 1 shows TRUE. Any other value shows FALSE.
-          If row("CounterpartyExposureFlag") = 1 Then
+          If Not IsDBNull(row("CounterpartyExposureFlag")) AndAlso row("CounterpartyExposureFlag") = 1 Then
             GridRiskCFE.Rows(index).Cells("RiskCFEFlag").Value() = "TRUE"
           Else
             GridRiskCFE.Rows(index).Cells("RiskCFEFlag").Value() = "FALSE"
@@ -504,7 +504,7 @@ Partial Public Class frmFund
           GridRiskCCP.Rows.Insert(index)
           GridRiskCCP.Rows(index).Cells("RiskCCPRanking").Value() = row("Ranking")
           ' Only a CCPExposureFlag equal to 1 shows TRUE. Any other value shows FALSE.
-          If row("CCPExposureFlag") = 1 Then
+          If Not IsDBNull(row("CCPExposureFlag")) AndAlso row("CCPExposureFlag") = 1 Then
             GridRiskCCP.Rows(index).Cells("RiskCCPFlag").Value() = "TRUE"
           Else
             GridRiskCCP.Rows(index).Cells("RiskCCPFlag").Value() = "FALSE"
