@@ -141,6 +141,19 @@ Public Class FundJobTests
     End Sub
 
     <Fact>
+    Public Sub HeadersSaveTheirDatesUnderACultureThatSeparatesDatesWithDots()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            CloseAll(OpenNewFund())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(New Date(2024, 3, 31), CDate(Query("SELECT ReportingPeriodEndDate FROM AIFM").Rows(0)(0)))
+        Assert.Equal(New Date(2020, 5, 1), CDate(Query("SELECT AIFInceptionDate FROM AIFs").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub PrincipalUpdateSavesTheGeographicalFocusAndRefusesASumOtherThan100()
         Dim fund = OpenNewFund()
         Fill(fund, {14, 15, 16, 17, 18, 19, 20, 21}, "0", "10", "40,5", "29.5", "0", "20", "0", "0")
@@ -154,6 +167,10 @@ Public Class FundJobTests
         Assert.Equal({"0", "10", "40.5", "29.5", "0", "20", "0", "0"}, Texts(fund, 14, 15, 16, 17, 18, 19, 20, 21))
         Assert.Equal({"5", "5", "50", "20", "0", "20", "0", "0"}, Texts(fund, 22, 23, 24, 25, 26, 27, 28, 29))
         Assert.Equal(1, CInt(Query("SELECT AIFSectionP2 FROM AIFs").Rows(0)(0)))
+        ' 0.1 + 64.1 + 35.8 is not 100 in binary floating point.
+        Fill(fund, {14, 15, 16, 17, 18, 19, 20, 21}, "0,1", "64,1", "35,8", "0", "0", "0", "0", "0")
+        Click(fund.Button9)
+        Assert.Equal({Saved}, Messages)
         CloseAll(fund)
     End Sub
 
@@ -383,9 +400,11 @@ Public Class FundJobTests
         Assert.True(fund.RadioButton6.Checked)
         Assert.Equal(1, CInt(Query("SELECT AIFSectionI2 FROM AIFs").Rows(0)(0)))
         fund.TextBox30.Text = "na"
+        Fill(fund, {37, 38, 39}, "0,1", "64,1", "35,8")
         Click(fund.Button17)
         fund = Reopen(fund)
         Assert.Equal("NA", fund.TextBox30.Text)
+        Assert.Equal({"0.1", "64.1", "35.8"}, Texts(fund, 37, 38, 39))
         Assert.Equal(-1.0, CDbl(Query("SELECT AnnualInvestmentReturnRate FROM AIFs").Rows(0)(0)))
         CloseAll(fund)
     End Sub
@@ -417,6 +436,9 @@ Public Class FundJobTests
         Assert.True(fund.RadioButton8.Checked)
         Assert.Equal("M", fund.ComboBox4.Text)
         Assert.Equal({True, False, False, True, False}, {fund.RadioButton12, fund.RadioButton14, fund.RadioButton16, fund.RadioButton18, fund.RadioButton20}.Select(Function(r) r.Checked))
+        Fill(fund, portfolio, "0,1", "64,1", "35,8", "0", "0", "0", "0", "2500")
+        Click(fund.Button18)
+        Assert.Equal({Saved}, Messages)
         CloseAll(fund)
     End Sub
 
