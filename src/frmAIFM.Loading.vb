@@ -469,10 +469,7 @@ Partial Public Class frmAIFM
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This runs on form load because of the Handles clause; the method name plays no part.
-    ''' </summary>
-    Private Sub frmNewCIFD_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAIFM_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         LoadData()
     End Sub
 

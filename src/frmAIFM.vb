@@ -50,14 +50,14 @@ Partial Public Class frmAIFM
     Public ValidError As Boolean = False
     Public ValidErrorMessage As String = ""
 
-    Private Sub frmNewCIFD_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmAIFM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Errors while closing the database are ignored so that they can never stop the form from
         ' closing.
         On Error Resume Next
         CloseDatabase()
     End Sub
 
-    Private Sub frmNewCIF_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmAIFM_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Enter moves focus to the next control in tab order, wrapping at the end and including
         ' nested controls.
         If e.KeyCode = Windows.Forms.Keys.Enter Then
