@@ -1,13 +1,13 @@
 Public Class frmAssumptions
-    Dim LNewPerson As Boolean = True
-    Public Property NewPerson() As Boolean
+    Dim LNewRecord As Boolean = True
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
+            LNewRecord = Value
             ' The question number is the key of the row being edited, so it cannot change.
-            If NewPerson = False Then
+            If NewRecord = False Then
                 TextBox1.ReadOnly = True
             End If
         End Set
@@ -34,7 +34,7 @@ Public Class frmAssumptions
             Dim QuestionNumber As Integer = CInt(TextBox1.Text.Trim)
             Dim Description As String = TextBox2.Text.Trim
 
-            If NewPerson Then
+            If NewRecord Then
                 ' A new question must not reuse a number already in the table.
                 Dim dt As New DataTable
                 Dim dtc As New OleDb.OleDbCommand("SELECT * FROM AIFMAssumptions WHERE QuestionNumber=?", objConn)
@@ -50,7 +50,7 @@ Public Class frmAssumptions
             Try
                 ' The AIFM table holds a single manager, so its assumptions are keyed by the
                 ' question number alone.
-                If NewPerson = False Then
+                If NewRecord = False Then
                     StringSQL = "UPDATE AIFMAssumptions SET [AssumptionDescription]=? WHERE QuestionNumber=?;"
                     oSQLcmd.Parameters.AddWithValue("@AssumptionDescription", Description)
                     oSQLcmd.Parameters.AddWithValue("@QuestionNumber", QuestionNumber)
@@ -77,6 +77,6 @@ Public Class frmAssumptions
 
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewCode As String)
         InitializeComponent()
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 End Class

@@ -1,13 +1,13 @@
 Public Class frmAssumptionsAIF
-    Dim LNewPerson As Boolean = True
-    Public Property NewPerson() As Boolean
+    Dim LNewRecord As Boolean = True
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
+            LNewRecord = Value
             ' The question number is the key of the row being edited, so it cannot change.
-            If NewPerson = False Then
+            If NewRecord = False Then
                 TextBox1.ReadOnly = True
             End If
         End Set
@@ -34,7 +34,7 @@ Public Class frmAssumptionsAIF
             Dim QuestionNumber As Integer = CInt(TextBox1.Text.Trim)
             Dim Description As String = TextBox2.Text.Trim
 
-            If NewPerson Then
+            If NewRecord Then
                 ' A new question must not reuse a number the fund already has.
                 Dim dt As New DataTable
                 Dim dtc As New OleDb.OleDbCommand("SELECT * FROM AIFAssumptions WHERE AIFcode=? AND QuestionNumber=?", objConn)
@@ -49,7 +49,7 @@ Public Class frmAssumptionsAIF
             End If
 
             Try
-                If NewPerson = False Then
+                If NewRecord = False Then
                     StringSQL = "UPDATE AIFAssumptions SET [AssumptionDescription]=? WHERE AIFcode=? AND QuestionNumber=?;"
                     oSQLcmd.Parameters.AddWithValue("@AssumptionDescription", Description)
                     oSQLcmd.Parameters.AddWithValue("@AIFcode", FundCode)
@@ -78,6 +78,6 @@ Public Class frmAssumptionsAIF
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewCode As String)
         InitializeComponent()
         FundCode = NewCode
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 End Class

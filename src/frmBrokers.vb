@@ -1,17 +1,17 @@
 Public Class frmBrokers
-    Dim LNewPerson As Boolean = True
-    Public Property NewPerson() As Boolean
+    Dim LNewRecord As Boolean = True
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
-            If NewPerson = False Then
-                Label1.Text = ShareClassID
+            LNewRecord = Value
+            If NewRecord = False Then
+                Label1.Text = RecordID
             End If
         End Set
     End Property
-    Dim ShareClassID As Integer
+    Dim RecordID As Integer
     Dim FundCode As String
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
@@ -44,8 +44,8 @@ Public Class frmBrokers
 
             Try
                 ' Build the SQL statement to be used next.
-                If NewPerson = False Then
-                    StringSQL = "UPDATE AIFPrimeBrokers SET [EntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE PrimeBrokersRecordNumber =" & ShareClassID & " AND AIFcode=?;"
+                If NewRecord = False Then
+                    StringSQL = "UPDATE AIFPrimeBrokers SET [EntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE PrimeBrokersRecordNumber =" & RecordID & " AND AIFcode=?;"
                     ' OLE DB binds ? placeholders by position, not by name, so these must stay in
                     ' the UPDATE's order: name, BIC, LEI, then fund code.
                     oSQLcmd.Parameters.AddWithValue("@EntityName", Name)
@@ -84,10 +84,10 @@ Public Class frmBrokers
     End Sub
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewID As Integer, ByVal NewCode As String)
         InitializeComponent()
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' Set last: the NewPerson setter copies ShareClassID into Label1, so assigning it earlier
+        ' Set last: the NewRecord setter copies RecordID into Label1, so assigning it earlier
         ' would show 0 instead of the record number.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 End Class

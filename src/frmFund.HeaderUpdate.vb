@@ -231,9 +231,9 @@ Partial Public Class frmFund
             Dim ObjTrans As OleDb.OleDbTransaction = objConn.BeginTransaction()
             Try
                 Dim AIFS As String
-                ' NewPerson decides between updating the existing AIFs row and inserting a new one
+                ' NewRecord decides between updating the existing AIFs row and inserting a new one
                 ' with its placeholder rows.
-                If Not NewPerson Then
+                If Not NewRecord Then
                     ' OLE DB binds ? placeholders by position, not by name, so parameters must be
                     ' added in the order the ? marks appear. The date goes in as a #MM/dd/yyyy#
                     ' literal. The integer fields come from parsed numbers and are placed in the
@@ -465,7 +465,7 @@ Partial Public Class frmFund
                 ObjTrans.Commit()
                 MsgBox("Database succesfully updated.", MsgBoxStyle.Information)
                 ' The fund now exists: a further Update saves it instead of inserting it again.
-                If NewPerson Then NewPerson = False
+                If NewRecord Then NewRecord = False
             Catch ex As Exception
                 ' The rollback also removes a new fund's row and its placeholder rows, not just
                 ' the statement that failed.

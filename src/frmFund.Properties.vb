@@ -1,17 +1,17 @@
 Partial Public Class frmFund
     Inherits System.Windows.Forms.Form
 
-    Private LNewPerson As Boolean = True
-    Public Property NewPerson() As Boolean
+    Private LNewRecord As Boolean = True
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
+            LNewRecord = value
             ' Only the False case has side effects. Setting True later does not clear txtCode or
             ' make it editable again.
-            If Not (NewPerson) Then
-                ' This reads FundCode, so FundCode has to be assigned before NewPerson is set to
+            If Not (NewRecord) Then
+                ' This reads FundCode, so FundCode has to be assigned before NewRecord is set to
                 ' False.
                 txtCode.Text = FundCode
                 txtCode.ReadOnly = True
@@ -167,11 +167,11 @@ Partial Public Class frmFund
 
         ' This call is required by the designer.
         InitializeComponent()
-        ' Assigned before NewPerson, whose setter copies FundCode into txtCode and loads the fund
+        ' Assigned before NewRecord, whose setter copies FundCode into txtCode and loads the fund
         ' data for an existing entry.
         FundCode = NewCode
         ' Add any initialization after the InitializeComponent() call.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
         ' PeriodType goes through the setter, so lblRPT and the quarter fields are updated. An
         ' unrecognised code shows in the label but enables no fields.
         ReportingPeriodType = PeriodType

@@ -3,19 +3,19 @@ Imports System.Data.OleDb
 
 Public Class frmIndAssetExp
 
-    Dim LNewPerson As Boolean = True
+    Dim LNewRecord As Boolean = True
 
-    Dim ShareClassID As Integer
+    Dim RecordID As Integer
     Dim FundCode As String
 
-    Property NewPerson() As Boolean
+    Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
-            If NewPerson = False Then
-                Label1.Text = ShareClassID
+            LNewRecord = Value
+            If NewRecord = False Then
+                Label1.Text = RecordID
             End If
 
         End Set
@@ -28,11 +28,11 @@ Public Class frmIndAssetExp
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' ShareClassID must be set before NewPerson, because the setter copies it into Label1 when
+        ' RecordID must be set before NewRecord, because the setter copies it into Label1 when
         ' editing an existing entry.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
 
     End Sub
 
@@ -95,7 +95,7 @@ Public Class frmIndAssetExp
 
 
             Try
-                If NewPerson = False Then
+                If NewRecord = False Then
 
                     Command_Text = "UPDATE AIFAssetTypeExposures SET [SubAssetType]=?,[GrossValue]=?,[LongValue]=?,[ShortValue]=? WHERE AIFRecordNumber =? AND AIFcode=?;"
 
@@ -110,12 +110,12 @@ Public Class frmIndAssetExp
                 Command = New OleDbCommand(Command_Text, objConn)
                 ' OLE DB binds the ? markers by position and ignores these names, so the Add order
                 ' must match the column order in each statement.
-                If NewPerson = False Then
+                If NewRecord = False Then
                     Command.Parameters.AddWithValue("@SubAssetType", LSubAssetType)
                     Command.Parameters.AddWithValue("@GrossValue", LGrossValue)
                     Command.Parameters.AddWithValue("@LongValue", LLongVAlue)
                     Command.Parameters.AddWithValue("@ShortValue", LShortValue)
-                    Command.Parameters.AddWithValue("@AIFRecordNumber", ShareClassID)
+                    Command.Parameters.AddWithValue("@AIFRecordNumber", RecordID)
                     Command.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))
                 Else
                     Command.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))

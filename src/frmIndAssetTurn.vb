@@ -1,17 +1,17 @@
 Imports System.Data.OleDb
 Public Class frmIndAssetTurn
 
-    Dim LNewPerson As Boolean = True
-    Dim ShareClassID As Integer
+    Dim LNewRecord As Boolean = True
+    Dim RecordID As Integer
     Dim FundCode As String
-    Property NewPerson() As Boolean
+    Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
-            If Not (NewPerson) Then
-                Label1.Text = ShareClassID
+            LNewRecord = Value
+            If Not (NewRecord) Then
+                Label1.Text = RecordID
             End If
         End Set
     End Property
@@ -23,10 +23,10 @@ Public Class frmIndAssetTurn
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' Must run after ShareClassID is set, because the setter shows it in Label1 when editing.
-        NewPerson = NewEntry
+        ' Must run after RecordID is set, because the setter shows it in Label1 when editing.
+        NewRecord = NewEntry
 
     End Sub
 
@@ -81,7 +81,7 @@ Public Class frmIndAssetTurn
                 Dim Str As String
                 Dim Command As New OleDbCommand()
                 Command.Connection = objConn
-                If Not (NewPerson) Then
+                If Not (NewRecord) Then
                     ' OleDb binds ? markers by position, so the AddWithValue calls must stay in
                     ' the same order as the markers.
                     Str = "UPDATE AIFAssetTypeTurnover SET [TurnoverSubAssetType]=?,[MarketValue]=?,[NotionalValue]=?" _
@@ -89,7 +89,7 @@ Public Class frmIndAssetTurn
                     Command.Parameters.AddWithValue("@TurnoverSubAssetType", LAssetType)
                     Command.Parameters.AddWithValue("@MarketValue", LMarketValue)
                     Command.Parameters.AddWithValue("@NotionalValue", LNotionalValue)
-                    Command.Parameters.AddWithValue("@AIFRecordNumber", ShareClassID)
+                    Command.Parameters.AddWithValue("@AIFRecordNumber", RecordID)
                     Command.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))
                 Else
                     Str = "INSERT INTO AIFAssetTypeTurnover (AIFcode,TurnoverSubAssetType,MarketValue,NotionalValue) values " _

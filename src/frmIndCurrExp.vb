@@ -3,18 +3,18 @@ Imports System.Data.OleDb
 Public Class frmIndCurrExp
     Inherits System.Windows.Forms.Form
 
-    Private LNewPerson As Boolean = True
-    Private ShareClassID As Integer
+    Private LNewRecord As Boolean = True
+    Private RecordID As Integer
     Private FundCode As String
 
-    Public Property NewPerson As Boolean
+    Public Property NewRecord As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(value As Boolean)
-            LNewPerson = value
-            If Not NewPerson Then
-                Label1.Text = ShareClassID
+            LNewRecord = value
+            If Not NewRecord Then
+                Label1.Text = RecordID
             End If
         End Set
     End Property
@@ -23,10 +23,10 @@ Public Class frmIndCurrExp
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' This must come after ShareClassID is set, or the setter shows 0 in Label1 when editing.
-        NewPerson = NewEntry
+        ' This must come after RecordID is set, or the setter shows 0 in Label1 when editing.
+        NewRecord = NewEntry
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
@@ -71,7 +71,7 @@ Public Class frmIndCurrExp
                 Return
             End If
             Try
-                If Not NewPerson Then
+                If Not NewRecord Then
                     ' OleDb binds "?" placeholders by position and ignores parameter names, so the
                     ' AddWithValue calls must stay in the same order as the placeholders.
                     strSQL = "UPDATE AIFCurrencyExposures SET [ExposureCurrency]=?,[LongPositionValue]=?,[ShortPositionValue]=? WHERE AIFRecordNumber =? AND AIFcode=?;"
@@ -79,7 +79,7 @@ Public Class frmIndCurrExp
                     myCommand.Parameters.AddWithValue("@ExposureCurrency", CurrType)
                     myCommand.Parameters.AddWithValue("@LongPositionValue", CurrVal1)
                     myCommand.Parameters.AddWithValue("@ShortPositionValue", CurrVal2)
-                    myCommand.Parameters.AddWithValue("@AIFRecordNumber", ShareClassID)
+                    myCommand.Parameters.AddWithValue("@AIFRecordNumber", RecordID)
                     myCommand.Parameters.AddWithValue("@AIFcode", FundCode)
                 Else
                     strSQL = "INSERT INTO AIFCurrencyExposures (AIFcode,ExposureCurrency,LongPositionValue,ShortPositionValue) values (?,?,?,?)"

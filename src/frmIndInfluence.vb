@@ -2,20 +2,20 @@
 ''' Adds a row when NewEntry is True, otherwise edits record NewID of fund NewCode.
 ''' </summary>
 Public Class frmIndInfluence
-    Dim LNewPerson As Boolean = True
-    Dim ShareClassID As Integer
+    Dim LNewRecord As Boolean = True
+    Dim RecordID As Integer
     Dim FundCode As String
 
 
-    Property NewPerson() As Boolean
+    Property NewRecord() As Boolean
         Get
-            NewPerson = LNewPerson
+            NewRecord = LNewRecord
 
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
-            If NewPerson = False Then
-                Label1.Text = ShareClassID
+            LNewRecord = value
+            If NewRecord = False Then
+                Label1.Text = RecordID
             End If
 
 
@@ -28,11 +28,11 @@ Public Class frmIndInfluence
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' Must follow the ShareClassID assignment, because the setter copies ShareClassID into
+        ' Must follow the RecordID assignment, because the setter copies RecordID into
         ' Label1 when editing.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
 
     End Sub
 
@@ -103,7 +103,7 @@ Public Class frmIndInfluence
 
                 Dim SqlText As String
 
-                If NewPerson = False Then
+                If NewRecord = False Then
 
                     SqlText = "UPDATE AIFCompaniesDominantInfluence " & _
                               "SET [EntityName]=?," & _
@@ -112,7 +112,7 @@ Public Class frmIndInfluence
                               "[TransactionType]=?," & _
                               "[OtherTransactionTypeDescription]=?," & _
                               "[VotingRightsRate]=" & VotingRate & " " & _
-                              "WHERE AIFRecordNumber =" & ShareClassID & " AND AIFcode=?;"
+                              "WHERE AIFRecordNumber =" & RecordID & " AND AIFcode=?;"
 
                 Else
 
@@ -128,7 +128,7 @@ Public Class frmIndInfluence
                 ' OleDb binds "?" by position, not name, so parameters must follow placeholder
                 ' order: the fund code is first for INSERT and last for UPDATE, where it fills the
                 ' WHERE clause.
-                If NewPerson Then
+                If NewRecord Then
                     objCmd.Parameters.AddWithValue("?", FundCode)
                 End If
                 objCmd.Parameters.AddWithValue("?", Entityname)
@@ -136,7 +136,7 @@ Public Class frmIndInfluence
                 objCmd.Parameters.AddWithValue("?", EntityLEI)
                 objCmd.Parameters.AddWithValue("?", TransactionType)
                 objCmd.Parameters.AddWithValue("?", TransactionDescription)
-                If Not NewPerson Then
+                If Not NewRecord Then
                     objCmd.Parameters.AddWithValue("?", FundCode)
                 End If
 

@@ -1,13 +1,13 @@
 Public Class frmInstruments
-    Private LNewPerson As Boolean = True
+    Private LNewRecord As Boolean = True
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
-            Dim dummy = NewPerson
+            LNewRecord = value
+            Dim dummy = NewRecord
         End Set
     End Property
 
@@ -100,7 +100,7 @@ Public Class frmInstruments
 
     Public Sub New(ByVal NewEntry As Boolean)
         InitializeComponent()
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -9,20 +9,20 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class frmInstrumentsAIF
 
-    Dim LNewPerson As Boolean = True
-    Dim ShareClassID As Integer
+    Dim LNewRecord As Boolean = True
+    Dim RecordID As Integer
     Dim FundCode As String
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(Value As Boolean)
-            LNewPerson = Value
-            ' For an existing entry the ranking is fixed to ShareClassID and locked, so the WHERE
-            ' clauses that use ShareClassID and the ranking shown on screen always agree.
-            If NewPerson = False Then
-                Me.ComboBox2.Text = ShareClassID
+            LNewRecord = Value
+            ' For an existing entry the ranking is fixed to RecordID and locked, so the WHERE
+            ' clauses that use RecordID and the ranking shown on screen always agree.
+            If NewRecord = False Then
+                Me.ComboBox2.Text = RecordID
                 Me.ComboBox2.Enabled = False
                 LoadInstrumentsAIF()
             End If
@@ -197,10 +197,10 @@ Public Class frmInstrumentsAIF
                 ' code, sub asset type and ranking.
                 If SubAssetType = "NTA_NTA_NOTA" Then
 
-                    If Not NewPerson Then
+                    If Not NewRecord Then
                         SQLQuery = "UPDATE AIFMainInstrumentsTraded SET " &
                                "[SubAssetType]='" & "NTA_NTA_NOTA',[InstrumentCodeType]='',[InstrumentName]='',[ISINInstrumentIdentification]='',[PositionValue]=0,[PositionType]='',[ShortPositionHedgingRate]=0,[AIIExchangeCode]='',[AIIProductCode]='',[AIIDerivativeType]='',[AIIPutCallIdentifier]='',[AIIExpiryDate]=#01/01/1900#,[AIIStrikePrice]=0 " &
-                               "WHERE Ranking =" & ShareClassID & " AND AIFcode=?" & ";"
+                               "WHERE Ranking =" & RecordID & " AND AIFcode=?" & ";"
                         QueryParams = New String() {FundCode}
                     Else
                         SQLQuery = "INSERT INTO AIFMainInstrumentsTraded (AIFcode,SubAssetType,Ranking) " &
@@ -259,11 +259,11 @@ Public Class frmInstrumentsAIF
                         End If
                     End If
 
-                    If Not NewPerson Then
+                    If Not NewRecord Then
 
                         SQLQuery = "UPDATE AIFMainInstrumentsTraded SET " &
                                "[SubAssetType]=?,[InstrumentName]=?,[InstrumentCodeType]=?,[PositionType]=?,[PositionValue]=" & PositionValue & ",[ShortPositionHedgingRate]=" & ShortPositionHedgingRate & ",[ISINInstrumentIdentification]=?,[AIIExchangeCode]=?,[AIIProductCode]=?,[AIIDerivativeType]=?,[AIIPutCallIdentifier]=?,[AIIExpiryDate]=#" & Format(AIIExpiryDate, "MM\/dd\/yyyy") & "#,[AIIStrikePrice]=" & AIIStrikePrice & " " &
-                               "WHERE Ranking =" & ShareClassID & " AND AIFcode=?" & ";"
+                               "WHERE Ranking =" & RecordID & " AND AIFcode=?" & ";"
                         ' FundCode comes last because AIFcode=? is the final placeholder, in the
                         ' WHERE clause. Ranking, value, rate, date and strike price are written
                         ' into the text, not bound.
@@ -299,16 +299,16 @@ Public Class frmInstrumentsAIF
     End Sub
 
     ''' <summary>
-    ''' ShareClassID and FundCode must be assigned before NewPerson. Its setter reads both to lock
+    ''' RecordID and FundCode must be assigned before NewRecord. Its setter reads both to lock
     ''' the ranking and load the existing row.
     ''' </summary>
     Public Sub New(NewEntry As Boolean, NewID As Integer, NewCode As String)
         ' This call is required by the designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 
 
@@ -321,7 +321,7 @@ Public Class frmInstrumentsAIF
 
             dt = New DataTable
 
-            cmd = New OleDbCommand("SELECT * FROM AIFMainInstrumentsTraded WHERE Ranking =" & ShareClassID & " AND AIFcode =? ORDER BY Ranking", objConn)
+            cmd = New OleDbCommand("SELECT * FROM AIFMainInstrumentsTraded WHERE Ranking =" & RecordID & " AND AIFcode =? ORDER BY Ranking", objConn)
             cmd.Parameters.AddWithValue("?", "" & FundCode)
             cmd.CommandType = CommandType.Text
             da = New OleDbDataAdapter(cmd)

@@ -1,15 +1,15 @@
 Public Class frmLevSources
-    Private LNewPerson As Boolean = True
-    Private ShareClassID As Integer
+    Private LNewRecord As Boolean = True
+    Private RecordID As Integer
     Private FundCode As String
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
-            If Not NewPerson Then
-                ComboBox2.Text = ShareClassID
+            LNewRecord = value
+            If Not NewRecord Then
+                ComboBox2.Text = RecordID
                 ComboBox2.Enabled = False
             End If
         End Set
@@ -71,7 +71,7 @@ Public Class frmLevSources
                 End If
 
                 Dim strSQL As String
-                If Not NewPerson Then
+                If Not NewRecord Then
                     strSQL = "UPDATE AIFBorrowingSource SET " & _
                         "[BorrowingSourceFlag]=1," & _
                         "[LeverageAmount]=?," & _
@@ -91,7 +91,7 @@ Public Class frmLevSources
                 cmdAccess.Parameters.AddWithValue("@EntityIdentificationLEI", SExplanation)
                 ' The row is matched on the ranking passed in at construction. The box is locked
                 ' when editing, so it shows that same value.
-                cmdAccess.Parameters.AddWithValue("@Ranking", ShareClassID)
+                cmdAccess.Parameters.AddWithValue("@Ranking", RecordID)
                 cmdAccess.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))
                 cmdAccess.ExecuteNonQuery()
                 ' Set before Close so the caller sees OK.
@@ -112,10 +112,10 @@ Public Class frmLevSources
         ' This call is required by the designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' Runs last because the setter copies ShareClassID into the ranking box, so the ID must
+        ' Runs last because the setter copies RecordID into the ranking box, so the ID must
         ' already be assigned and the controls built.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 End Class

@@ -1,19 +1,19 @@
 Imports System.Data.OleDb
 Public Class frmLevStructures
-    Dim LNewPerson As Boolean = True
-    Dim ShareClassID As Integer
+    Dim LNewRecord As Boolean = True
+    Dim RecordID As Integer
     Dim FundCode As String
 
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
+            LNewRecord = Value
 
-            If NewPerson = False Then
-                Label1.Text = ShareClassID
+            If NewRecord = False Then
+                Label1.Text = RecordID
             End If
         End Set
     End Property
@@ -81,7 +81,7 @@ Public Class frmLevStructures
                 End If
 
                 ' An edit matches the row by both record number and fund code.
-                If NewPerson = False Then
+                If NewRecord = False Then
 
                     sql = "UPDATE AIFControlledStructures SET [ControlledStructureEntityName]=?" _
                         & ",[EntityIdentificationBIC]=?" _
@@ -98,12 +98,12 @@ Public Class frmLevStructures
                 ' OLE DB binds parameters by position, not by name, so each AddWithValue order
                 ' must match the ? order in its statement. The insert takes the fund code first,
                 ' the update takes it last.
-                If NewPerson = False Then
+                If NewRecord = False Then
                     sqlcmd.Parameters.AddWithValue("@name", LControlledStructureEntityName)
                     sqlcmd.Parameters.AddWithValue("@bic", EntityIdentificationBIC)
                     sqlcmd.Parameters.AddWithValue("@lei", EntityIdentificationLEI)
                     sqlcmd.Parameters.AddWithValue("@value", LControlledStructureExposureValue)
-                    sqlcmd.Parameters.AddWithValue("@id", ShareClassID)
+                    sqlcmd.Parameters.AddWithValue("@id", RecordID)
                     sqlcmd.Parameters.AddWithValue("@code", FundCode)
                 Else
                     sqlcmd.Parameters.AddWithValue("@code", FundCode)
@@ -134,12 +134,12 @@ Public Class frmLevStructures
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
 
-        ' Set last: the setter copies ShareClassID into Label1, so the ID and the designer
+        ' Set last: the setter copies RecordID into Label1, so the ID and the designer
         ' controls must exist first.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
 
     End Sub
 

@@ -1,15 +1,15 @@
 Public Class frmMarkets
-    Private LNewPerson As Boolean = True
+    Private LNewRecord As Boolean = True
     ' Empty for the AIFM's five principal markets (table AIFM); a fund code for that fund's three
     ' principal markets (table AIFPrincipalMarket).
     Dim FundCode As String
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
+            LNewRecord = value
         End Set
     End Property
 
@@ -122,6 +122,6 @@ Public Class frmMarkets
     Public Sub New(ByVal NewEntry As Boolean, Optional ByVal NewCode As String = "")
         InitializeComponent()
         FundCode = NewCode
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 End Class

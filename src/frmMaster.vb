@@ -5,21 +5,21 @@ Imports System.Data.OleDb
 ''' AIFMaster, keyed by MasterRecordNumber and the fund code.
 ''' </summary>
 Public Class frmMaster
-    Dim LNewPerson As Boolean = True
-    Public Property NewPerson() As Boolean
+    Dim LNewRecord As Boolean = True
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
-            If NewPerson = False Then
-                Label1.Text = ShareClassID
+            LNewRecord = Value
+            If NewRecord = False Then
+                Label1.Text = RecordID
                 ' The grid's EDIT passes only the record number, so the row is read here.
                 LoadMaster()
             End If
         End Set
     End Property
-    Dim ShareClassID As Integer
+    Dim RecordID As Integer
     Dim FundCode As String
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
@@ -52,13 +52,13 @@ Public Class frmMaster
                 Dim oSQLcmd As OleDbCommand
                 ' OLE DB binds ? placeholders by position: the UPDATE takes the record number and
                 ' fund code last, the INSERT takes the fund code first.
-                If NewPerson = False Then
+                If NewRecord = False Then
                     StringSQL = "UPDATE AIFMaster SET [MasterName]=?,[MasterReportingMemberState]=?,[MasterNationalCode]=? WHERE MasterRecordNumber =? AND AIFcode=?;"
                     oSQLcmd = New OleDbCommand(StringSQL, objConn)
                     oSQLcmd.Parameters.AddWithValue("?", Name)
                     oSQLcmd.Parameters.AddWithValue("?", Country)
                     oSQLcmd.Parameters.AddWithValue("?", NationalCode)
-                    oSQLcmd.Parameters.AddWithValue("?", ShareClassID)
+                    oSQLcmd.Parameters.AddWithValue("?", RecordID)
                     oSQLcmd.Parameters.AddWithValue("?", If(FundCode, ""))
                 Else
                     StringSQL = "INSERT INTO AIFMaster (AIFcode,MasterName,MasterReportingMemberState,MasterNationalCode) values (?,?,?,?)"
@@ -90,7 +90,7 @@ Public Class frmMaster
         Try
             Dim dt As New DataTable
             Dim cmd As New OleDbCommand("SELECT * FROM AIFMaster WHERE MasterRecordNumber =? AND AIFcode =?", objConn)
-            cmd.Parameters.AddWithValue("?", ShareClassID)
+            cmd.Parameters.AddWithValue("?", RecordID)
             cmd.Parameters.AddWithValue("?", If(FundCode, ""))
             cmd.CommandType = CommandType.Text
             Dim da As New OleDbDataAdapter(cmd)
@@ -111,9 +111,9 @@ Public Class frmMaster
 
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewID As Integer, ByVal NewCode As String)
         InitializeComponent()
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' Set last: the NewPerson setter shows ShareClassID in Label1 and loads that row.
-        NewPerson = NewEntry
+        ' Set last: the NewRecord setter shows RecordID in Label1 and loads that row.
+        NewRecord = NewEntry
     End Sub
 End Class

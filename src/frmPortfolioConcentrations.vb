@@ -1,19 +1,19 @@
 Public Class frmPortfolioConcentrations
-    Dim LNewPerson As Boolean = True
-    Dim ShareClassID As Integer
+    Dim LNewRecord As Boolean = True
+    Dim RecordID As Integer
     Dim FundCode As String
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Set(value As Boolean)
-            LNewPerson = value
-            If Not NewPerson Then
-                ' When editing, ShareClassID holds the ranking of the existing row. It is shown
+            LNewRecord = value
+            If Not NewRecord Then
+                ' When editing, RecordID holds the ranking of the existing row. It is shown
                 ' and locked so that the row matched by WHERE Ranking cannot change.
-                ComboBox2.Text = ShareClassID
+                ComboBox2.Text = RecordID
                 ComboBox2.Enabled = False
             End If
         End Set
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
     End Property
 
@@ -23,10 +23,10 @@ Public Class frmPortfolioConcentrations
     ''' </summary>
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewID As Integer, ByVal NewCode As String)
         InitializeComponent()
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' This must run after ShareClassID is assigned, because the setter reads it.
-        NewPerson = NewEntry
+        ' This must run after RecordID is assigned, because the setter reads it.
+        NewRecord = NewEntry
     End Sub
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
@@ -84,7 +84,7 @@ Public Class frmPortfolioConcentrations
             Try
                 If AssetType = "NTA_NTA" Then
 
-                    If Not NewPerson Then
+                    If Not NewRecord Then
                         ' Switching an entry to NTA_NTA blanks every other field and sets both
                         ' values to 0.
                         Command = "UPDATE AIFPortfolioConcentrations SET " & _
@@ -97,7 +97,7 @@ Public Class frmPortfolioConcentrations
                                     "[CounterpartyEntityName]=''," & _
                                     "[EntityIdentificationBIC]=''," & _
                                     "[EntityIdentificationLEI]=''" & _
-                                    " WHERE Ranking =" & ShareClassID & " AND AIFcode=?;"
+                                    " WHERE Ranking =" & RecordID & " AND AIFcode=?;"
                     Else
                         ' Columns not listed take the table's defaults.
                         Command = "INSERT INTO AIFPortfolioConcentrations (AIFcode,AssetType,Ranking) values " & _
@@ -180,7 +180,7 @@ Public Class frmPortfolioConcentrations
                         Exit Sub
                     End If
 
-                    If Not NewPerson Then
+                    If Not NewRecord Then
                         Command = "UPDATE AIFPortfolioConcentrations SET " & _
                                     "[AssetType]=?," & _
                                     "[PositionType]=?," & _
@@ -191,7 +191,7 @@ Public Class frmPortfolioConcentrations
                                     "[CounterpartyEntityName]=?," & _
                                     "[EntityIdentificationBIC]=?," & _
                                     "[EntityIdentificationLEI]=?" & _
-                                    " WHERE Ranking =" & ShareClassID & " AND AIFcode=?;"
+                                    " WHERE Ranking =" & RecordID & " AND AIFcode=?;"
                     Else
                         Command = "INSERT INTO AIFPortfolioConcentrations (AIFcode,AssetType,Ranking,PositionType," & _
                         "MarketType,MarketCode,AggregatedValueAmount,AggregatedValueRate,CounterpartyEntityName," & _
@@ -203,7 +203,7 @@ Public Class frmPortfolioConcentrations
                     ' so the order of adds must follow the order of ? in the SQL. AIFcode comes
                     ' last for UPDATE and first for INSERT.
                     Dim myOleDbCommand As New OleDb.OleDbCommand(Command, objConn)
-                    If Not NewPerson Then
+                    If Not NewRecord Then
                         myOleDbCommand.Parameters.AddWithValue("@AssetType", AssetType)
                         myOleDbCommand.Parameters.AddWithValue("@PositionType", TempPositionType)
                         myOleDbCommand.Parameters.AddWithValue("@MarketType", TempPositionCode)

@@ -1,11 +1,11 @@
 ''' <summary>
-''' Dialog for one principal exposure of fund FundCode; NewPerson chooses between inserting a new
+''' Dialog for one principal exposure of fund FundCode; NewRecord chooses between inserting a new
 ''' row and updating the existing row at that ranking.
 ''' </summary>
 Public Class frmPrincipalExposures
 
-    Private LNewPerson As Boolean = True
-    Private ShareClassID As Integer
+    Private LNewRecord As Boolean = True
+    Private RecordID As Integer
     Private FundCode As String
 
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewID As Integer, ByVal NewCode As String)
@@ -14,23 +14,23 @@ Public Class frmPrincipalExposures
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' This must come after ShareClassID is set, because the setter copies ShareClassID into
+        ' This must come after RecordID is set, because the setter copies RecordID into
         ' the ranking box when editing.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
-            ' In edit mode ShareClassID holds the ranking of the row being changed, and the box is
+            LNewRecord = value
+            ' In edit mode RecordID holds the ranking of the row being changed, and the box is
             ' locked so the shown ranking matches the one used in the WHERE clause.
-            If NewPerson = False Then
-                ComboBox2.Text = CStr(ShareClassID)
+            If NewRecord = False Then
+                ComboBox2.Text = CStr(RecordID)
                 ComboBox2.Enabled = False
             End If
         End Set
@@ -84,7 +84,7 @@ Public Class frmPrincipalExposures
                 ' clears those columns to empty strings and zero.
                 If AssetMacroType = "NTA" Then
                     Dim SQL As String
-                    If NewPerson = False Then
+                    If NewRecord = False Then
                         SQL = "UPDATE AIFPrincipalExposures SET [AssetMacroType]='NTA',[SubAssetType]='',[PositionType]='',[AggregatedValueAmount]=0,[AggregatedValueRate]=0,[CounterpartyEntityName]='',[EntityIdentificationBIC]='',[EntityIdentificationLEI]='' WHERE Ranking =? AND AIFcode=?;"
                     Else
                         SQL = "INSERT INTO AIFPrincipalExposures (AIFcode,AssetMacroType,Ranking) values (?,'NTA',?)"
@@ -93,8 +93,8 @@ Public Class frmPrincipalExposures
                     Dim objCmd0 As New OleDb.OleDbCommand(SQL, objConn)
                     ' Same positional rule here: the UPDATE takes Ranking then AIFcode, the INSERT
                     ' takes AIFcode then Ranking.
-                    If NewPerson = False Then
-                        objCmd0.Parameters.AddWithValue("@Ranking", ShareClassID)
+                    If NewRecord = False Then
+                        objCmd0.Parameters.AddWithValue("@Ranking", RecordID)
                         objCmd0.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))
                     Else
                         objCmd0.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))
@@ -159,7 +159,7 @@ Public Class frmPrincipalExposures
                     End If
 
                     Dim SQL As String
-                    If NewPerson = False Then
+                    If NewRecord = False Then
                         SQL = "UPDATE AIFPrincipalExposures SET [AssetMacroType]=?,[SubAssetType]=?,[PositionType]=?,[AggregatedValueAmount]=?,[AggregatedValueRate]=?,[CounterpartyEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =? AND AIFcode=?;"
                     Else
                         SQL = "INSERT INTO AIFPrincipalExposures (AIFcode,AssetMacroType,Ranking,SubAssetType,PositionType,AggregatedValueAmount,AggregatedValueRate,CounterpartyEntityName,EntityIdentificationBIC,EntityIdentificationLEI) values (?,?,?,?,?,?,?,?,?,?)"
@@ -170,7 +170,7 @@ Public Class frmPrincipalExposures
                     ' OleDb binds parameters by position, not by name, so these calls must follow
                     ' the order of the ? marks in the SQL above; the INSERT branch uses a
                     ' different order.
-                    If NewPerson = False Then
+                    If NewRecord = False Then
                         objCmd0.Parameters.AddWithValue("@AssetMacroType", AssetMacroType)
                         objCmd0.Parameters.AddWithValue("@SubAssetType", SubAssetType)
                         objCmd0.Parameters.AddWithValue("@PositionType", PositionType)
@@ -179,9 +179,9 @@ Public Class frmPrincipalExposures
                         objCmd0.Parameters.AddWithValue("@CounterpartyEntityName", CounterpartyEntityName)
                         objCmd0.Parameters.AddWithValue("@EntityIdentificationBIC", EntityIdentificationBIC)
                         objCmd0.Parameters.AddWithValue("@EntityIdentificationLEI", EntityIdentificationLEI)
-                        ' Edit mode matches on ShareClassID, not on the Ranking parsed from the
+                        ' Edit mode matches on RecordID, not on the Ranking parsed from the
                         ' box.
-                        objCmd0.Parameters.AddWithValue("@Ranking", ShareClassID)
+                        objCmd0.Parameters.AddWithValue("@Ranking", RecordID)
                         objCmd0.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))
                     Else
                         objCmd0.Parameters.AddWithValue("@AIFcode", If(FundCode, ""))

@@ -1,18 +1,18 @@
 Public Class frmRiskCCP
-    Private LNewPerson As Boolean = True
-    Public Property NewPerson() As Boolean
+    Private LNewRecord As Boolean = True
+    Public Property NewRecord() As Boolean
         Get
-            NewPerson = LNewPerson
+            NewRecord = LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
-            If NewPerson = False Then 'Available for modification and deletion only
-                ComboBox2.Text = ShareClassID
+            LNewRecord = value
+            If NewRecord = False Then 'Available for modification and deletion only
+                ComboBox2.Text = RecordID
                 ComboBox2.Enabled = False
             End If
         End Set
     End Property
-    Private ShareClassID As Integer
+    Private RecordID As Integer
     Private FundCode As String
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
@@ -60,10 +60,10 @@ Public Class frmRiskCCP
                 If LEI.Length > 0 Then If LEI.Length <> 20 Then MsgBox("The LEI code is not valid. It should be 20 characters.", MsgBoxStyle.Critical) : Exit Sub
                 '----------------------------------------------------------------------
                 Dim CmdUpdate As String
-                If NewPerson = False Then
+                If NewRecord = False Then
                     ' The row is found by the ranking passed to the constructor, not by the
                     ' ranking box, which is locked while editing.
-                    CmdUpdate = "UPDATE AIFCCPExposures SET [CCPExposureFlag]=1,[CCPExposureValue]=" & Deductible & ",[CCPIdentificationEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =" & ShareClassID & " AND AIFcode=?;"
+                    CmdUpdate = "UPDATE AIFCCPExposures SET [CCPExposureFlag]=1,[CCPExposureValue]=" & Deductible & ",[CCPIdentificationEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =" & RecordID & " AND AIFcode=?;"
                 End If
                 Dim cmd As New OleDb.OleDbCommand(CmdUpdate, objConn)
                 cmd.Parameters.AddWithValue("?", Name)
@@ -87,10 +87,10 @@ Public Class frmRiskCCP
 
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewID As Integer, ByVal NewCode As String)
         InitializeComponent()
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' ShareClassID must be set before NewPerson, because the setter copies it into the ranking
+        ' RecordID must be set before NewRecord, because the setter copies it into the ranking
         ' box when editing an existing entry.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 End Class

@@ -2,21 +2,21 @@ Imports System.Data.OleDb
 
 Public Class frmRiskCTF
 
-    Private LNewPerson As Boolean = True
-    Dim ShareClassID As Integer
+    Private LNewRecord As Boolean = True
+    Dim RecordID As Integer
     Dim FundCode As String
 
-    Property NewPerson() As Boolean
+    Property NewRecord() As Boolean
         Get
-            NewPerson = LNewPerson
+            NewRecord = LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
+            LNewRecord = Value
 
-            If NewPerson = False Then
+            If NewRecord = False Then
                 ' For an existing entry the ranking box shows the stored ranking and is locked,
                 ' since that ranking selects the row to update.
-                ComboBox2.Text = ShareClassID
+                ComboBox2.Text = RecordID
                 ComboBox2.Enabled = False
             End If
         End Set
@@ -84,8 +84,8 @@ Public Class frmRiskCTF
                 End If
 
                 Dim strSQL As String
-                If NewPerson = False Then
-                    strSQL = "UPDATE AIFCounterPartyExposures SET [CounterpartyExposureFlag]=1,[CounterpartyTotalExposureRate]=" & TOTALExPRATE & ",[CounterpartyIdentificationEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =" & ShareClassID & " AND CounterpartyExposuresCategory='C' AND AIFcode=?;"
+                If NewRecord = False Then
+                    strSQL = "UPDATE AIFCounterPartyExposures SET [CounterpartyExposureFlag]=1,[CounterpartyTotalExposureRate]=" & TOTALExPRATE & ",[CounterpartyIdentificationEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =" & RecordID & " AND CounterpartyExposuresCategory='C' AND AIFcode=?;"
                 End If
 
                 Dim cmdSQL As New OleDbCommand(strSQL, objConn)
@@ -114,12 +114,12 @@ Public Class frmRiskCTF
 
     Sub New(ByVal NewEntry As Boolean, ByVal NewID As Integer, ByVal NewCode As String)
         InitializeComponent()
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
 
-        ' Assigned last because the NewPerson setter copies ShareClassID into the ranking box, so
-        ' ShareClassID has to be set first.
-        NewPerson = NewEntry
+        ' Assigned last because the NewRecord setter copies RecordID into the ranking box, so
+        ' RecordID has to be set first.
+        NewRecord = NewEntry
     End Sub
 
 End Class

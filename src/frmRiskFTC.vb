@@ -1,11 +1,11 @@
 Imports System.Data.OleDb
 
 Public Class frmRiskFTC
-    Dim LNewPerson As Boolean = True
+    Dim LNewRecord As Boolean = True
 
     ''' <summary>
-    ''' Must run InitializeComponent first, and set ShareClassID before NewPerson, because the
-    ''' NewPerson setter copies ShareClassID into ComboBox2.
+    ''' Must run InitializeComponent first, and set RecordID before NewRecord, because the
+    ''' NewRecord setter copies RecordID into ComboBox2.
     ''' </summary>
     Public Sub New(ByVal NewEntry As Boolean, ByVal NewID As Integer, ByVal NewCode As String)
 
@@ -13,25 +13,25 @@ Public Class frmRiskFTC
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        NewPerson = NewEntry
+        NewRecord = NewEntry
     End Sub
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
-            ' An existing entry keeps its rank: the combo shows ShareClassID and is locked.
-            If NewPerson = False Then
-                ComboBox2.Text = ShareClassID
+            LNewRecord = value
+            ' An existing entry keeps its rank: the combo shows RecordID and is locked.
+            If NewRecord = False Then
+                ComboBox2.Text = RecordID
                 ComboBox2.Enabled = False
             End If
         End Set
     End Property
-    Private ShareClassID As Integer
+    Private RecordID As Integer
     Dim FundCode As String
 
     Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles cmdOK.Click
@@ -96,7 +96,7 @@ Public Class frmRiskFTC
                     End If
                 End If
 
-                If NewPerson = False Then
+                If NewRecord = False Then
                     ssql = ("UPDATE AIFCounterPartyExposures SET [CounterpartyExposureFlag]=1,[CounterpartyTotalExposureRate]=?,[CounterpartyIdentificationEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =? AND CounterpartyExposuresCategory='F' AND AIFcode=?;")
                 End If
 
@@ -107,7 +107,7 @@ Public Class frmRiskFTC
                 cmd.Parameters.AddWithValue("?", strAIFCounterpartyName)
                 cmd.Parameters.AddWithValue("?", strEntityIdentificationBIC)
                 cmd.Parameters.AddWithValue("?", strEntityIdentificationLEI)
-                cmd.Parameters.AddWithValue("?", ShareClassID)
+                cmd.Parameters.AddWithValue("?", RecordID)
                 ' A Nothing FundCode is sent as an empty string.
                 cmd.Parameters.AddWithValue("?", If(FundCode, ""))
                 cmd.ExecuteNonQuery()

@@ -1,19 +1,19 @@
 Imports System.Data.OleDb
 Public Class frmRiskGroups
-    Dim LNewPerson As Boolean = True
-    Dim ShareClassID As Integer
+    Dim LNewRecord As Boolean = True
+    Dim RecordID As Integer
     Dim FundCode As String
 
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
+            LNewRecord = Value
 
-            If NewPerson = False Then
-                Label1.Text = ShareClassID
+            If NewRecord = False Then
+                Label1.Text = RecordID
             End If
         End Set
     End Property
@@ -62,7 +62,7 @@ Public Class frmRiskGroups
                 End If
 
                 ' An edit matches the row by both record number and fund code.
-                If NewPerson = False Then
+                If NewRecord = False Then
 
                     sql = "UPDATE AIFInvestorGroups SET [InvestorGroupType]=?" _
                         & ",[InvestorGroupRate]=?" _
@@ -76,10 +76,10 @@ Public Class frmRiskGroups
                 Dim sqlcmd As OleDbCommand = New OleDbCommand(sql, objConn)
                 ' OLE DB binds parameters by position, so each AddWithValue order must match the ?
                 ' order in its statement. The insert takes the fund code first, the update last.
-                If NewPerson = False Then
+                If NewRecord = False Then
                     sqlcmd.Parameters.AddWithValue("?", LInvestorGroupType)
                     sqlcmd.Parameters.AddWithValue("?", LInvestorGroupRate)
-                    sqlcmd.Parameters.AddWithValue("?", ShareClassID)
+                    sqlcmd.Parameters.AddWithValue("?", RecordID)
                     sqlcmd.Parameters.AddWithValue("?", If(FundCode, ""))
                 Else
                     sqlcmd.Parameters.AddWithValue("?", If(FundCode, ""))
@@ -108,12 +108,12 @@ Public Class frmRiskGroups
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
 
-        ' Set last: the setter copies ShareClassID into Label1. On edit the caller fills
+        ' Set last: the setter copies RecordID into Label1. On edit the caller fills
         ' ComboBox4 and TextBox3 from the grid.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
 
     End Sub
 

@@ -3,19 +3,19 @@ Imports System.Data.OleDb
 
 Public Class frmRiskMarket
 
-    Dim LNewPerson As Boolean = True
+    Dim LNewRecord As Boolean = True
 
-    Dim ShareClassID As Integer
+    Dim RecordID As Integer
     Dim FundCode As String
 
-    Property NewPerson() As Boolean
+    Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
-            If NewPerson = False Then
-                Label1.Text = ShareClassID
+            LNewRecord = Value
+            If NewRecord = False Then
+                Label1.Text = RecordID
             End If
 
         End Set
@@ -28,11 +28,11 @@ Public Class frmRiskMarket
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        ' ShareClassID must be set before NewPerson, because the setter copies it into Label1 when
+        ' RecordID must be set before NewRecord, because the setter copies it into Label1 when
         ' editing an existing entry. On edit the caller fills the boxes from the grid.
-        NewPerson = NewEntry
+        NewRecord = NewEntry
 
     End Sub
 
@@ -135,7 +135,7 @@ Public Class frmRiskMarket
 
 
             Try
-                If NewPerson = False Then
+                If NewRecord = False Then
 
                     Command_Text = "UPDATE AIFMarketRiskMeasures SET [RiskMeasureType]=?,[RiskMeasureValue]=?,[LessFiveYearsRiskMeasureValue]=?,[FifthteenYearsRiskMeasureValue]=?,[MoreFifthteenYearsRiskMeasureValue]=?,[CurrentMarketRiskMeasureValue]=?,[LowerMarketRiskMeasureValue]=?,[HigherMarketRiskMeasureValue]=?,[VARValue]=?,[VARCalculationMethodCodeType]=?,[RiskMeasureDescription]=? WHERE AIFRecordNumber =? AND AIFcode=?;"
 
@@ -149,7 +149,7 @@ Public Class frmRiskMarket
                 ' OLE DB binds the ? markers by position, so the Add order must match the column
                 ' order: the insert takes the fund code first, the update takes the record number
                 ' and fund code last.
-                If NewPerson = True Then
+                If NewRecord = True Then
                     Command.Parameters.AddWithValue("?", If(FundCode, ""))
                 End If
                 Command.Parameters.AddWithValue("?", LRiskMeasureType)
@@ -163,8 +163,8 @@ Public Class frmRiskMarket
                 Command.Parameters.AddWithValue("?", LVARValue)
                 Command.Parameters.AddWithValue("?", LVARMethod)
                 Command.Parameters.AddWithValue("?", LDescription)
-                If NewPerson = False Then
-                    Command.Parameters.AddWithValue("?", ShareClassID)
+                If NewRecord = False Then
+                    Command.Parameters.AddWithValue("?", RecordID)
                     Command.Parameters.AddWithValue("?", If(FundCode, ""))
                 End If
                 Command.ExecuteNonQuery()

@@ -5,14 +5,14 @@ Imports System.Data.OleDb
 ''' AIFShareClass, keyed by ShareClassRecordNumber and the fund code.
 ''' </summary>
 Public Class frmShareClass
-    Dim LNewPerson As Boolean = True
-    Public Property NewPerson() As Boolean
+    Dim LNewRecord As Boolean = True
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal Value As Boolean)
-            LNewPerson = Value
-            If NewPerson = False Then
+            LNewRecord = Value
+            If NewRecord = False Then
                 Label1.Text = ShareClassID
                 ' The grid's EDIT passes only the record number, so the row is read here.
                 LoadShareClass()
@@ -58,7 +58,7 @@ Public Class frmShareClass
                 Dim oSQLcmd As OleDbCommand
                 ' OLE DB binds ? placeholders by position: the UPDATE takes the record number and
                 ' fund code last, the INSERT takes the fund code first.
-                If NewPerson = False Then
+                If NewRecord = False Then
                     StringSQL = "UPDATE AIFShareClass SET [ShareClassName]=?,[ShareClassNationalCode]=?,[ShareClassIdentifierISIN]=?,[ShareClassIdentifierCUSIP]=?,[ShareClassIdentifierSEDOL]=?,[ShareClassIdentifierTicker]=?,[ShareClassIdentifierRIC]=? WHERE ShareClassRecordNumber =? AND AIFcode=?;"
                     oSQLcmd = New OleDbCommand(StringSQL, objConn)
                     oSQLcmd.Parameters.AddWithValue("?", Name)
@@ -131,7 +131,7 @@ Public Class frmShareClass
         InitializeComponent()
         ShareClassID = NewID
         FundCode = NewCode
-        ' Set last: the NewPerson setter shows ShareClassID in Label1 and loads that row.
-        NewPerson = NewEntry
+        ' Set last: the NewRecord setter shows ShareClassID in Label1 and loads that row.
+        NewRecord = NewEntry
     End Sub
 End Class

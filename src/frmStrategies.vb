@@ -9,23 +9,23 @@ Public Class frmStrategies
 
     ''' <summary>
     ''' True means the dialog inserts a new row; False means it updates the row identified by
-    ''' ShareClassID and FundCode.
+    ''' RecordID and FundCode.
     ''' </summary>
-    Private LNewPerson As Boolean = True
-    Private ShareClassID As Int32
+    Private LNewRecord As Boolean = True
+    Private RecordID As Int32
     Private FundCode As String
     Private LPredType As String = ""
 
 
-    Public Property NewPerson() As Boolean
+    Public Property NewRecord() As Boolean
         Get
-            Return LNewPerson
+            Return LNewRecord
         End Get
         Set(ByVal value As Boolean)
-            LNewPerson = value
+            LNewRecord = value
 
-            If (Not NewPerson) Then
-                Label1.Text = ShareClassID
+            If (Not NewRecord) Then
+                Label1.Text = RecordID
             End If
         End Set
     End Property
@@ -108,11 +108,11 @@ Public Class frmStrategies
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        ' ShareClassID must be set before NewPerson, because the NewPerson setter shows it in
+        ' RecordID must be set before NewRecord, because the NewRecord setter shows it in
         ' Label1.
-        ShareClassID = NewID
+        RecordID = NewID
         FundCode = NewCode
-        NewPerson = NewEntry
+        NewRecord = NewEntry
         ' PredType runs after InitializeComponent because its setter changes the radio buttons and
         ' combo boxes.
         PredType = NewPredType
@@ -240,8 +240,8 @@ Public Class frmStrategies
                 Dim strsql As String
 
                 ' The update matches on both the record number and the fund code.
-                If NewPerson = False Then
-                    strsql = "UPDATE AIFInvestmentStrategies SET [InvestmentStrategiesCategory]=?,[StrategyType]=?,[PrimaryStrategyFlag]=" & PrimaryStrategyFlag & ",[StrategyNAVRate]=" & StrategyNAVRate & ",[StrategyTypeOtherDescription]=? WHERE AIFRecordNumber =" & ShareClassID & " AND AIFcode=?;"
+                If NewRecord = False Then
+                    strsql = "UPDATE AIFInvestmentStrategies SET [InvestmentStrategiesCategory]=?,[StrategyType]=?,[PrimaryStrategyFlag]=" & PrimaryStrategyFlag & ",[StrategyNAVRate]=" & StrategyNAVRate & ",[StrategyTypeOtherDescription]=? WHERE AIFRecordNumber =" & RecordID & " AND AIFcode=?;"
                 Else
                     strsql = "INSERT INTO AIFInvestmentStrategies (AIFcode,InvestmentStrategiesCategory,StrategyType,PrimaryStrategyFlag,StrategyNAVRate,StrategyTypeOtherDescription) values (?,?,?," & PrimaryStrategyFlag & "," & StrategyNAVRate & ",?)"
                 End If
@@ -252,7 +252,7 @@ Public Class frmStrategies
                 ' OLE DB parameters are matched by position, not by name. They must be added in
                 ' the same order as the "?" marks: Category, StrategyType, OtherDescription, then
                 ' AIFcode for the UPDATE.
-                If NewPerson = False Then
+                If NewRecord = False Then
                     objCmd.Parameters.AddWithValue("@Category", strCategory)
                     objCmd.Parameters.AddWithValue("@StrategyType", strCode)
                     objCmd.Parameters.AddWithValue("@OtherDescription", StrategyTypeOtherDescription)
