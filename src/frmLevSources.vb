@@ -40,9 +40,9 @@ Public Class frmLevSources
 
             Dim RankingID As Integer = CInt(ComboBox2.Text.Trim)
             Try
-                Dim SAgency As String = ""
-                Dim SLevel As String = ""
-                Dim SExplanation As String = ""
+                Dim EntityName As String = ""
+                Dim BIC As String = ""
+                Dim LEI As String = ""
                 Dim LAmount As Double
                 If IsNumeric(TextBox3.Text.Trim) Then
                     ' CLng rounds half to even, so "1234.5" gives 1234 and "1234.6" gives 1235.
@@ -51,20 +51,20 @@ Public Class frmLevSources
                     MsgBox("You have to specify the Value.", MsgBoxStyle.Critical)
                     Exit Try
                 End If
-                SAgency = txtName.Text.Trim
-                SLevel = txtBIC.Text.Trim
-                SExplanation = txtLEI.Text.Trim
+                EntityName = txtName.Text.Trim
+                BIC = txtBIC.Text.Trim
+                LEI = txtLEI.Text.Trim
 
                 ' BIC and LEI are optional. If given, they must be exactly 11 and 20 characters.
                 ' MaxLength already blocks longer input.
-                If SLevel.Length > 0 Then
-                    If SLevel.Length <> 11 Then
+                If BIC.Length > 0 Then
+                    If BIC.Length <> 11 Then
                         MsgBox("The BIC code is not valid. It should be 11 characters.", MsgBoxStyle.Critical)
                         Exit Try
                     End If
                 End If
-                If SExplanation.Length > 0 Then
-                    If SExplanation.Length <> 20 Then
+                If LEI.Length > 0 Then
+                    If LEI.Length <> 20 Then
                         MsgBox("The LEI code is not valid. It should be 20 characters.", MsgBoxStyle.Critical)
                         Exit Try
                     End If
@@ -86,9 +86,9 @@ Public Class frmLevSources
                 ' keep the order of the markers in the SQL.
                 Dim cmdAccess As New OleDb.OleDbCommand(strSQL, objConn)
                 cmdAccess.Parameters.AddWithValue("@LeverageAmount", LAmount)
-                cmdAccess.Parameters.AddWithValue("@BorrowingSourceEntityName", SAgency)
-                cmdAccess.Parameters.AddWithValue("@EntityIdentificationBIC", SLevel)
-                cmdAccess.Parameters.AddWithValue("@EntityIdentificationLEI", SExplanation)
+                cmdAccess.Parameters.AddWithValue("@BorrowingSourceEntityName", EntityName)
+                cmdAccess.Parameters.AddWithValue("@EntityIdentificationBIC", BIC)
+                cmdAccess.Parameters.AddWithValue("@EntityIdentificationLEI", LEI)
                 ' The row is matched on the ranking passed in at construction. The box is locked
                 ' when editing, so it shows that same value.
                 cmdAccess.Parameters.AddWithValue("@Ranking", RecordID)

@@ -33,20 +33,15 @@ Public Class frmRiskCCP
                 MsgBox("You have to specify the Exp. Value.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
-            Dim SHAID As Integer = 0
-            SHAID = ComboBox2.Text.Trim()
             Try
                 '---------------------------------------------------------------------
                 Dim Name, BIC, LEI As String
-                Dim Owners As String = ""
                 Name = "" : BIC = "" : LEI = ""
-                Dim Deductible As Double = 0
-                Dim Insurance As Boolean = True
-                Dim Thresholds As Double = 0
+                Dim ExposureValue As Double = 0
                 '----------------------------------------------------------------------
                 If IsNumeric(TextBox3.Text.Trim) Then
                     ' CLng rounds half to even, so "1234.5" is saved as 1234 and "1235.5" as 1236.
-                    Deductible = CLng(CDbl(TextBox3.Text.Trim)) \ 1
+                    ExposureValue = CLng(CDbl(TextBox3.Text.Trim)) \ 1
                 Else
                     MsgBox("You have to specify the Exp. Value.", MsgBoxStyle.Critical)
                     Exit Sub
@@ -63,7 +58,7 @@ Public Class frmRiskCCP
                 If NewRecord = False Then
                     ' The row is found by the ranking passed to the constructor, not by the
                     ' ranking box, which is locked while editing.
-                    CmdUpdate = "UPDATE AIFCCPExposures SET [CCPExposureFlag]=1,[CCPExposureValue]=" & Deductible & ",[CCPIdentificationEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =" & RecordID & " AND AIFcode=?;"
+                    CmdUpdate = "UPDATE AIFCCPExposures SET [CCPExposureFlag]=1,[CCPExposureValue]=" & ExposureValue & ",[CCPIdentificationEntityName]=?,[EntityIdentificationBIC]=?,[EntityIdentificationLEI]=? WHERE Ranking =" & RecordID & " AND AIFcode=?;"
                 End If
                 Dim cmd As New OleDb.OleDbCommand(CmdUpdate, objConn)
                 cmd.Parameters.AddWithValue("?", Name)
