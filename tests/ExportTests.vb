@@ -1,7 +1,7 @@
 Imports System.Xml
 
 ''' <summary>
-''' The main window's XML exports, jobs 8 to 11: each writes its file into ExportFiles under the
+''' The main window's XML exports: each writes its file into ExportFiles under the
 ''' next file number, the file passes the schema check and the number is recorded in AIFM; an
 ''' export that the code refuses shows its message and leaves no file and no number behind.
 ''' </summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The fund window's dialogs and grids (jobs 15, 17-20, 23-27, 29-30 in part, 34) and the
-''' refresh of the main window's funds list when the fund window closes (job 7).
+''' The fund window's dialogs and grids, and the refresh of the main window's funds list when the
+''' fund window closes.
 ''' </summary>
 Public Class FundGridTests
 

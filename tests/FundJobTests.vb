@@ -1,6 +1,6 @@
 ''' <summary>
-''' The fund window's jobs 14, 16, 21, 22 and 28 to 33: each saves what was typed, shows it again
-''' when the fund is opened anew, and refuses a mistake that its code checks for.
+''' The fund window's Update buttons: each saves what was typed, shows it again when the fund is
+''' opened anew, and refuses a mistake that its code checks for.
 ''' </summary>
 Public Class FundJobTests
 
