@@ -139,9 +139,8 @@ Partial Public Class frmFund
                     Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
 
                     ' The sum, rounded to 6 decimals to drop binary rounding noise, must equal 100,
-                    ' with no further tolerance, unlike the financing
-                    ' profile, which accepts 99 to 101. A non-numeric rate makes CDbl throw and
-                    ' lands in the Catch below.
+                    ' with no further tolerance, unlike the financing profile, which accepts 99 to
+                    ' 101. A non-numeric rate makes CDbl throw and lands in the Catch below.
                     If Math.Round(CDbl(PortfolioLiquidityInDays0to1Rate) + CDbl(PortfolioLiquidityInDays2to7Rate) + CDbl(PortfolioLiquidityInDays8to30Rate) + CDbl(PortfolioLiquidityInDays31to90Rate) + CDbl(PortfolioLiquidityInDays91to180Rate) + CDbl(PortfolioLiquidityInDays181to365Rate) + CDbl(PortfolioLiquidityInDays365MoreRate), 6) <> 100 Then
                         MsgBox("The sum of Portfolio Liquidity should be 100%.", MsgBoxStyle.Critical)
                         Exit Sub
